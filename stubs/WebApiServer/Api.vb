@@ -23,7 +23,7 @@ Module Api
         {"GET AC9050/GetSelYakkyokuIchiran", AddressOf GetSelYakkyokuIchiran},
         {"POST AC9050/PostKanrenYakkyokuInf", AddressOf PostKanrenYakkyokuInf},
         {"GET AC9030/GetKyoshitsuInfo", Function(r) Numbered(Rooms.Where(Function(x) x.SistuCD = r.Q("SCode")).OrderBy(Function(x) x.RoomCD))},
-        {"GET AC9040/GetVitalKomoku", Function(r) Numbered(VitalItems.OrderBy(Function(x) x.Etc).ThenBy(Function(x) x.Key))},
+        {"GET AC9040/GetVitalKomoku", Function(r) Numbered(VitalItems.Where(Function(x) r.Q("SCode") = Facility.SistuCD).OrderBy(Function(x) x.Etc).ThenBy(Function(x) x.Key))},
         {"POST AC9040/PostVitalTsujoKomoku", Function(r) PostVital(r, "1")},
         {"POST AC9040/PostVitalJiyuKomoku", Function(r) PostVital(r, "2")},
         {"GET AC1000/GetEnableSyohoCodeData", AddressOf GetEnableSyohoCodeData},
