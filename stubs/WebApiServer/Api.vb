@@ -9,7 +9,7 @@ Imports WebApiServer.Program
 Module Api
 
     Public ReadOnly Routes As New Dictionary(Of String, Func(Of Req, Object))(StringComparer.OrdinalIgnoreCase) From {
-        {"GET AC0010/GetAPIVersion", Function(r) New RawText("""1.0.0""")},
+        {"GET AC0010/GetAPIVersion", Function(r) "1.0.0"},
         {"GET AC0010/CheckLogin", AddressOf CheckLogin},
         {"POST AC0010/PostException", AddressOf PostException},
         {"GET AC0100/GetRiyousyaIchiran", Function(r) ResidentRows(r, Function(x) r.Q("RCode") = "" OrElse x.RiyouCD = r.Q("RCode"))},
@@ -280,8 +280,6 @@ Module Api
                 .GSdate = c.strGSdate, .GEdate = c.strGEdate, .TSdate = c.strTSdate, .TEdate = c.strTEdate,
                 .TeikiyakuFlg = c.bTeikiyakuFlg, .TokkiJiko = c.strTokkiJiko, .TokkiJikoY = old.TokkiJikoY, .Yakuzaishi = c.strYakuzaishi,
                 .Nisuu = c.strNisuu, .Kaisu = c.strKaisu, .FukuHindo = c.strFukuHindo, .IryouKCD = c.strIryouKCD,
-                .GaiyoInf1 = Gaiyo(c.clsGaiyoInf1), .GaiyoInf2 = Gaiyo(c.clsGaiyoInf2), .GaiyoInf3 = Gaiyo(c.clsGaiyoInf3),
-                .GaiyoInf4 = Gaiyo(c.clsGaiyoInf4), .GaiyoInf5 = Gaiyo(c.clsGaiyoInf5), .GaiyoInf6 = Gaiyo(c.clsGaiyoInf6),
                 .CreateOPCD = If(old.SyohouCD Is Nothing, c.strRegisterOPCD, old.CreateOPCD), .LastUpdateOPCD = c.strRegisterOPCD}
             Upsert(Sheets, Function(s) s.SistuCD = sh.SistuCD AndAlso s.RiyouCD = sh.RiyouCD AndAlso s.SyohouCD = sh.SyohouCD, sh)
             ' 服薬期間から外れた日の服薬レコードは消す
@@ -289,13 +287,6 @@ Module Api
                                   (x.Nengappi < sh.SSdate OrElse x.Nengappi > sh.SEdate))
         Next
         Return m_objOk
-    End Function
-
-    Private Function Gaiyo(c As ClsSyohosenGaiyoYakuInfData) As StuSyohosenGaiyoYakuInfData
-        If c Is Nothing Then Return Nothing
-        Return New StuSyohosenGaiyoYakuInfData With {.nSecNo = c.nSecNo, .nRowNo = c.nRowNo, .strKuSbtCD = c.strKuSbtCD, .dRyo = c.dRyo,
-            .strHindoSbt = c.strHindoSbt, .strHindo = c.strHindo, .strJitenCD = c.strJitenCD, .strKaisu = c.strKaisu,
-            .CreateOPCD = c.strRegisterOPCD, .LastUpdateOPCD = c.strRegisterOPCD}
     End Function
 
     ''' <summary>処方箋とその服薬レコード・連絡事項を消す</summary>

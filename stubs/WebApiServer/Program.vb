@@ -33,14 +33,6 @@ Module Program
         End Function
     End Class
 
-    ''' <summary>ハンドラの戻り値がこの型なら本文をそのまま返す</summary>
-    Public Class RawText
-        Public Text As String
-        Public Sub New(s As String)
-            Text = s
-        End Sub
-    End Class
-
     Private m_strPort As String
     Private m_strBaseDir As String = AppDomain.CurrentDomain.BaseDirectory
     ' token → True: 本トークン / False: 仮トークン(AC0010/* のみ)
@@ -137,12 +129,7 @@ Module Program
                 Reply(ctx, 401, strType, "{""Message"":""Authorization has been denied for this request.""}")
                 Return
             End If
-            Dim objRet As Object = fnc(req)
-            If TypeOf objRet Is RawText Then
-                strOut = DirectCast(objRet, RawText).Text
-            Else
-                strOut = JsonConvert.SerializeObject(objRet)
-            End If
+            strOut = JsonConvert.SerializeObject(fnc(req))
         Catch ex As JsonException
             nStatus = 400
             strOut = JsonConvert.SerializeObject(New With {.Message = ex.Message})

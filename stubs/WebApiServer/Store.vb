@@ -58,7 +58,15 @@ Public Module Store
     Public Exceptions As New List(Of ClsExceptionData)
 
     Public Sub Load(strPath As String)
-        Dim sd = JsonConvert.DeserializeObject(Of Seed)(File.ReadAllText(strPath))
+        ' 省略時: SistuCD = 施設コード、CreateOPCD/LastUpdateOPCD = "0001"(片方だけなら同じ値)、交付日・処方日 = 服薬開始日
+        Dim jo = JObject.Parse(File.ReadAllText(strPath))
+        For Each o In jo.Properties().Select(Function(p) p.Value).OfType(Of JArray)().SelectMany(Function(a) a.OfType(Of JObject)())
+            If o("SistuCD") Is Nothing Then o("SistuCD") = jo("Facility")("SistuCD")
+            If o("LastUpdateOPCD") Is Nothing Then o("LastUpdateOPCD") = If(o("CreateOPCD"), "0001")
+            If o("CreateOPCD") Is Nothing Then o("CreateOPCD") = o("LastUpdateOPCD")
+            If o("SSdate") IsNot Nothing AndAlso o("SHdate") Is Nothing Then o("SHdate") = o("SSdate") : o("SyohouDate") = o("SSdate")
+        Next
+        Dim sd = jo.ToObject(Of Seed)()
         Facility = sd.Facility : Operators = sd.Operators : Rooms = sd.Rooms
         Pharmacies = sd.Pharmacies : FacilityPharmacies = sd.FacilityPharmacies
         ResidentPharmacies = sd.ResidentPharmacies : Contacts = sd.Contacts
