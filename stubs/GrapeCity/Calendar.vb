@@ -154,10 +154,9 @@ Namespace GrapeCity.Win.Calendar
 
     ''' <summary>月カレンダー。日を選ぶと SelectedDateChanged が起きる。日付ごとにメモ（Notes）を持ち、メモのある日は太字になる</summary>
     Public Class GcCalendar
-        Inherits Control
+        Inherits MonthCalendar
         Implements ISupportInitialize
 
-        Private ReadOnly m_cal As New MonthCalendar With {.MaxSelectionCount = 1, .Dock = DockStyle.Fill}
         Private m_dteSelected As Date = Date.Today
         Private m_dteFocus As Date = Date.Today
         Private ReadOnly m_dicNotes As New Dictionary(Of Date, Object)
@@ -166,9 +165,8 @@ Namespace GrapeCity.Win.Calendar
         Public Event SelectedDateChanged As EventHandler
 
         Public Sub New()
-            Controls.Add(m_cal)
-            m_cal.SetDate(m_dteSelected)
-            AddHandler m_cal.DateChanged, AddressOf Cal_DateChanged
+            MaxSelectionCount = 1
+            SetDate(m_dteSelected)
         End Sub
 
         Public Property HeaderFormat As String = ""
@@ -183,44 +181,22 @@ Namespace GrapeCity.Win.Calendar
         Public Property Weekdays As WeekdaysStyle
         Public ReadOnly Property NoteStyles As New List(Of NoteStyle)
 
-        Public Property ShowToday As Boolean
-            Get
-                Return m_cal.ShowToday
-            End Get
-            Set(value As Boolean)
-                m_cal.ShowToday = value
-            End Set
-        End Property
-
-        Public Property MinDate As DateTimeEx
-            Get
-                Return m_cal.MinDate
-            End Get
-            Set(value As DateTimeEx)
-                m_cal.MinDate = value.Date.Date
-            End Set
-        End Property
-
-        Public Property MaxDate As DateTimeEx
-            Get
-                Return m_cal.MaxDate
-            End Get
-            Set(value As DateTimeEx)
-                m_cal.MaxDate = value.Date.Date
-            End Set
-        End Property
-
         Public Property SelectedDate As DateTimeEx
             Get
                 Return m_dteSelected
             End Get
             Set(value As DateTimeEx)
                 Dim d = value.Date.Date
-                If d < m_cal.MinDate OrElse d > m_cal.MaxDate Then
+                If d < MinDate OrElse d > MaxDate Then
                     Throw New ArgumentOutOfRangeException("SelectedDate", d, "MinDate～MaxDate の範囲外です。")
                 End If
                 m_dteFocus = d
-                SyncCalendar(d)
+                m_bSync = True
+                Try
+                    SetDate(d)
+                Finally
+                    m_bSync = False
+                End Try
                 SetSelected(d)
             End Set
         End Property
@@ -245,29 +221,20 @@ Namespace GrapeCity.Win.Calendar
             Set(value As Object)
                 If value Is Nothing Then
                     m_dicNotes.Remove(d.Date)
-                    m_cal.RemoveBoldedDate(d.Date)
+                    RemoveBoldedDate(d.Date)
                 Else
                     m_dicNotes(d.Date) = value
-                    m_cal.AddBoldedDate(d.Date)
+                    AddBoldedDate(d.Date)
                 End If
-                m_cal.UpdateBoldedDates()
+                UpdateBoldedDates()
             End Set
         End Property
 
         ''' <summary>メモを全部消す</summary>
         Public Sub ClearNotes()
             m_dicNotes.Clear()
-            m_cal.RemoveAllBoldedDates()
-            m_cal.UpdateBoldedDates()
-        End Sub
-
-        Private Sub SyncCalendar(d As Date)
-            m_bSync = True
-            Try
-                m_cal.SetDate(d)
-            Finally
-                m_bSync = False
-            End Try
+            RemoveAllBoldedDates()
+            UpdateBoldedDates()
         End Sub
 
         Private Sub SetSelected(d As Date)
@@ -280,15 +247,11 @@ Namespace GrapeCity.Win.Calendar
             RaiseEvent SelectedDateChanged(Me, e)
         End Sub
 
-        Private Sub Cal_DateChanged(sender As Object, e As DateRangeEventArgs)
+        Protected Overrides Sub OnDateChanged(e As DateRangeEventArgs)
+            MyBase.OnDateChanged(e)
             If m_bSync Then Return
             m_dteFocus = e.Start.Date
             SetSelected(e.Start.Date)
-        End Sub
-
-        Protected Overrides Sub OnFontChanged(e As EventArgs)
-            MyBase.OnFontChanged(e)
-            m_cal.Font = Font
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

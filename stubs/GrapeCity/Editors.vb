@@ -46,17 +46,37 @@ Namespace GrapeCity.Win.Editors
     End Enum
 
 #Region "サイドボタン"
-    ''' <summary>エディタ横のボタンの基底</summary>
+    ''' <summary>エディタ横のボタンの基底。持ち主の右端に小さなボタンとして置かれる</summary>
     Public MustInherit Class SideButtonBase
+        Private m_enmVisible As ButtonVisibility = ButtonVisibility.Always
+        Friend m_ctlParent As Control
+        Friend m_btn As Button
+
         Public Property Name As String
-        Public Property Visible As ButtonVisibility = ButtonVisibility.Always
-        Public Property Text As String = ""
+        Public Property Text As String = "…"
+
+        ''' <summary>Always/ShowOnFocus は表示、NotShown/Never は非表示</summary>
+        Public Property Visible As ButtonVisibility
+            Get
+                Return m_enmVisible
+            End Get
+            Set(value As ButtonVisibility)
+                m_enmVisible = value
+                If m_btn IsNot Nothing Then m_btn.Visible = IsShown
+            End Set
+        End Property
+
+        Friend ReadOnly Property IsShown As Boolean
+            Get
+                Return m_enmVisible = ButtonVisibility.Always OrElse m_enmVisible = ButtonVisibility.ShowOnFocus
+            End Get
+        End Property
+
         Public ReadOnly Property Parent As Control
             Get
                 Return m_ctlParent
             End Get
         End Property
-        Friend m_ctlParent As Control
 
         Public Event Click As EventHandler
 
@@ -67,9 +87,14 @@ Namespace GrapeCity.Win.Editors
         Protected Overridable Sub OnClick(e As EventArgs)
             RaiseEvent Click(Me, e)
         End Sub
+
+        ''' <summary>この持ち主の上でボタンとして描くか</summary>
+        Friend Overridable Function HasButton(owner As Control) As Boolean
+            Return True
+        End Function
     End Class
 
-    ''' <summary>ドロップダウン（日付ならカレンダー）を開くボタン</summary>
+    ''' <summary>ドロップダウンを開くボタン（日付エディタではカレンダー）</summary>
     Public Class DropDownButton
         Inherits SideButtonBase
         Public Sub New()
@@ -80,6 +105,11 @@ Namespace GrapeCity.Win.Editors
             MyBase.OnClick(e)
             If TypeOf Parent Is GcDateTime Then CType(Parent, GcDateTime).ShowDropDownCalendar()
         End Sub
+
+        ''' <summary>開く物を持つのは日付エディタだけ</summary>
+        Friend Overrides Function HasButton(owner As Control) As Boolean
+            Return TypeOf owner Is GcDateTime
+        End Function
     End Class
 
     Public Class SideButton
@@ -90,11 +120,9 @@ Namespace GrapeCity.Win.Editors
         Inherits SideButtonBase
     End Class
 
-    ''' <summary>サイドボタンの一覧。追加されたボタンは持ち主の右端に小さなボタンとして置かれる</summary>
     Public Class SideButtonCollection
         Inherits Collection(Of SideButtonBase)
         Private ReadOnly m_owner As Control
-        Private ReadOnly m_dicBtn As New Dictionary(Of SideButtonBase, Button)
 
         Friend Sub New(owner As Control)
             m_owner = owner
@@ -109,19 +137,21 @@ Namespace GrapeCity.Win.Editors
         Protected Overrides Sub InsertItem(index As Integer, item As SideButtonBase)
             MyBase.InsertItem(index, item)
             item.m_ctlParent = m_owner
-            If item.Visible = ButtonVisibility.Never Then Return
-            Dim btn As New Button With {.Text = item.Text, .Dock = DockStyle.Right, .Width = 18, .TabStop = False,
-                                        .FlatStyle = FlatStyle.Flat, .Cursor = Cursors.Default, .Padding = Padding.Empty}
-            btn.FlatAppearance.BorderSize = 0
-            AddHandler btn.Click, Sub() item.PerformClick()
-            m_dicBtn(item) = btn
-            m_owner.Controls.Add(btn)
+            If Not item.HasButton(m_owner) Then Return
+            item.m_btn = New Button With {.Text = item.Text, .Dock = DockStyle.Right, .Width = 18, .TabStop = False,
+                                          .FlatStyle = FlatStyle.Flat, .Cursor = Cursors.Default, .Visible = item.IsShown}
+            item.m_btn.FlatAppearance.BorderSize = 0
+            AddHandler item.m_btn.Click, Sub() item.PerformClick()
+            m_owner.Controls.Add(item.m_btn)
         End Sub
 
         Protected Overrides Sub RemoveItem(index As Integer)
             Dim item = Me(index)
-            Dim btn As Button = Nothing
-            If m_dicBtn.TryGetValue(item, btn) Then m_owner.Controls.Remove(btn) : m_dicBtn.Remove(item) : btn.Dispose()
+            If item.m_btn IsNot Nothing Then
+                m_owner.Controls.Remove(item.m_btn)
+                item.m_btn.Dispose()
+                item.m_btn = Nothing
+            End If
             item.m_ctlParent = Nothing
             MyBase.RemoveItem(index)
         End Sub
@@ -146,6 +176,8 @@ Namespace GrapeCity.Win.Editors
         Private m_clrFore As Color = Color.Empty
         Private m_bApplyingColor As Boolean
         Protected m_bInit As Boolean
+        ''' <summary>フォーカスがあり編集用の書式で表示中か</summary>
+        Protected m_bEditing As Boolean
         Private ReadOnly m_objSideButtons As SideButtonCollection
 
         Protected Sub New()
@@ -487,7 +519,7 @@ Namespace GrapeCity.Win.Editors
         Private Sub RefreshText()
             m_bSettingText = True
             Try
-                MyBase.Text = If(m_datValue.HasValue, FormatValue(m_datValue.Value, Focused), "")
+                MyBase.Text = If(m_datValue.HasValue, FormatValue(m_datValue.Value, m_bEditing), "")
             Finally
                 m_bSettingText = False
             End Try
@@ -524,6 +556,7 @@ Namespace GrapeCity.Win.Editors
         End Sub
 
         Protected Overrides Sub OnEnter(e As EventArgs)
+            m_bEditing = True
             MyBase.OnEnter(e)
             If Not m_bInvalid Then RefreshText()
         End Sub
@@ -540,8 +573,12 @@ Namespace GrapeCity.Win.Editors
         End Sub
 
         Protected Overrides Sub OnLeave(e As EventArgs)
+            m_bEditing = False
             MyBase.OnLeave(e)
-            If Not m_bInvalid AndAlso Not CausesValidation Then CommitText() : RefreshText()
+            If Not CausesValidation Then
+                CommitText()
+                If Not m_bInvalid Then RefreshText()
+            End If
         End Sub
 
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
@@ -778,7 +815,7 @@ Namespace GrapeCity.Win.Editors
         Private Sub RefreshText()
             m_bSettingText = True
             Try
-                MyBase.Text = If(m_decValue.HasValue, m_objFields.Format(m_decValue.Value, Focused), "")
+                MyBase.Text = If(m_decValue.HasValue, m_objFields.Format(m_decValue.Value, m_bEditing), "")
             Finally
                 m_bSettingText = False
             End Try
@@ -821,6 +858,7 @@ Namespace GrapeCity.Win.Editors
         End Sub
 
         Protected Overrides Sub OnEnter(e As EventArgs)
+            m_bEditing = True
             MyBase.OnEnter(e)
             RefreshText()
         End Sub
@@ -831,6 +869,7 @@ Namespace GrapeCity.Win.Editors
         End Sub
 
         Protected Overrides Sub OnLeave(e As EventArgs)
+            m_bEditing = False
             MyBase.OnLeave(e)
             CommitText()
             RefreshText()
