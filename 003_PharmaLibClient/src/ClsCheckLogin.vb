@@ -1,0 +1,13 @@
+Imports PharmaLibGlobal
+
+''' <summary>
+''' ログイン確認用の定義
+''' </summary>
+Public Class ClsCheckLogin
+
+    ''' <summary>
+    ''' 仮トークン用の API キー（ログイン前に AC0010 を呼ぶための ID とパスワード）
+    ''' </summary>
+    Public Shared ReadOnly cWebAPIP As StuApiKeyInfo = New StuApiKeyInfo With {.ID = "webapi_p", .PASSWORD = "Pv7kQ2mX"}
+
+End Class
