@@ -17,8 +17,6 @@ Public Module ClientModules
 
     ''' <summary>ログインしたアプリケーションの種別（例外情報に載せる）</summary>
     Private m_enmAppType As GlobalDefines.EnmAppType
-    ''' <summary>表示中のローディング画面</summary>
-    Private m_frmLoading As FrmLoading
     ''' <summary>終了処理中</summary>
     Private m_bExiting As Boolean = False
 
@@ -148,36 +146,17 @@ Public Module ClientModules
     End Sub
 
     ''' <summary>
-    ''' ローディング画面を表示し、対象フォームを操作できなくする
+    ''' ローディング画面を対象フォームの中央に表示する（表示中は FrmLoading.IsLoading が True）
     ''' </summary>
     Public Sub ShowLoading(ByVal frmTarget As Form)
-        If m_frmLoading IsNot Nothing Then Exit Sub
-
-        FrmLoading.IsLoading = True
-        frmTarget.Enabled = False
-        m_frmLoading = New FrmLoading
-        m_frmLoading.StartPosition = FormStartPosition.Manual
-        ' 対象フォームの中央に出す
-        Dim rctTarget As Rectangle = frmTarget.RectangleToScreen(frmTarget.ClientRectangle)
-        m_frmLoading.Location = New Point(rctTarget.Left + (rctTarget.Width - m_frmLoading.Width) \ 2,
-                                          rctTarget.Top + (rctTarget.Height - m_frmLoading.Height) \ 2)
-        m_frmLoading.Show(frmTarget.TopLevelControl)
-        m_frmLoading.Refresh()
+        FrmLoading.ShowLoading(frmTarget)
     End Sub
 
     ''' <summary>
-    ''' ローディング画面を閉じ、対象フォームを操作できるように戻す（表示していなければ何もしない）
+    ''' ローディング画面を閉じる（表示していなければ何もしない）
     ''' </summary>
     Public Sub HideLoading(ByVal frmTarget As Form)
-        If m_frmLoading Is Nothing Then Exit Sub
-
-        m_frmLoading.Close()
-        m_frmLoading.Dispose()
-        m_frmLoading = Nothing
-        FrmLoading.IsLoading = False
-        If Not frmTarget.IsDisposed Then
-            frmTarget.Enabled = True
-        End If
+        FrmLoading.HideLoading()
     End Sub
 
 #End Region
