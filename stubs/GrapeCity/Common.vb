@@ -375,6 +375,7 @@ Namespace GrapeCity.Win.Components
                 dX = Math.Min(dX, dY) : dY = dX
             End If
             dX = Math.Max(dX, MinimumFactor) : dY = Math.Max(dY, MinimumFactor)
+            Dim dFactorNow As Double = m_dFactor
             m_dFactor = Math.Min(dX, dY)
 
             m_bApplying = True
@@ -389,6 +390,10 @@ Namespace GrapeCity.Win.Components
                     If ctl.Dock = DockStyle.None AndAlso Not (TypeOf ctl Is Form) Then
                         ctl.Bounds = New Rectangle(CInt(b.Bounds.X * dX), CInt(b.Bounds.Y * dY), CInt(b.Bounds.Width * dX), CInt(b.Bounds.Height * dY))
                     End If
+                    ' 各ポリシー（ResizeControl(ctl, 現在の倍率, 新しい倍率) を持つ）がコントロール内部を拡縮する
+                    For Each objPolicy In ResizePolicies
+                        objPolicy.ResizeControl(ctl, dFactorNow, m_dFactor)
+                    Next
                 Next
             Finally
                 m_ctlTarget.ResumeLayout()

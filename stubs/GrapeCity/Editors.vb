@@ -1035,12 +1035,23 @@ Namespace GrapeCity.Win.Editors
         Public Property ToolTipTitle As String = ""
         Public Property ToolTipIcon As ToolTipIcon = ToolTipIcon.Warning
         Private m_ttp As ToolTip
+        ''' <summary>表示中のバルーンとその対象（HideAll で消す）</summary>
+        Private Shared ReadOnly s_dicShown As New Dictionary(Of ToolTip, Control)
 
         Friend Overrides Sub Execute(ctl As Control, strMessage As String, e As CancelEventArgs)
             If m_ttp Is Nothing Then m_ttp = New ToolTip With {.IsBalloon = True}
             m_ttp.ToolTipTitle = ToolTipTitle
             m_ttp.ToolTipIcon = ToolTipIcon
             m_ttp.Show(If(strMessage, ""), ctl, 0, ctl.Height, 3000)
+            s_dicShown(m_ttp) = ctl
+        End Sub
+
+        ''' <summary>表示中のバルーンをすべて消す</summary>
+        Public Shared Sub HideAll()
+            For Each kv In s_dicShown
+                If Not kv.Value.IsDisposed Then kv.Key.Hide(kv.Value)
+            Next
+            s_dicShown.Clear()
         End Sub
     End Class
 
