@@ -13,11 +13,15 @@ Public Module ImageModule
         Dim Bmp As Bitmap = New Bitmap(ctrl.Width, ctrl.Height)
         Dim g As Graphics = Graphics.FromImage(Bmp)
         Dim hdc As IntPtr = g.GetHdc()
-        ' Flag 0 asks the control to paint itself into the bitmap, even when it is not active.
-        PrintWindow(ctrl.Handle, hdc, 0)
-        ' The DC has to be released before the Graphics is disposed or the bitmap is used.
-        g.ReleaseHdc(hdc)
-        g.Dispose()
+        Try
+            ' Flag 0 asks the control to paint itself into the bitmap, even when it is not active.
+            PrintWindow(ctrl.Handle, hdc, 0)
+        Finally
+            ' The DC has to be released before the Graphics is disposed or the bitmap is used,
+            ' also when PrintWindow throws (a held DC makes the Graphics finalizer fail).
+            g.ReleaseHdc(hdc)
+            g.Dispose()
+        End Try
 
         '-- 返すサイズが指定されている場合はそれに従う
         If nScale <> 1 Then
