@@ -89,8 +89,8 @@ Public Class ClsVersions
         _VersionPharmaApp = strExeVersion
         'アセンブリのバージョンを取得する
         _VersionPharmaLibClient = System.Diagnostics.FileVersionInfo.GetVersionInfo(Reflection.Assembly.GetExecutingAssembly().Location).FileVersion
-        _VersionPharmaLibGlobal = System.Diagnostics.FileVersionInfo.GetVersionInfo("PharmaLibGlobal.dll").FileVersion
-        _VersionPharmaLibUtility = System.Diagnostics.FileVersionInfo.GetVersionInfo("PharmaLibUtility.dll").FileVersion
+        _VersionPharmaLibGlobal = System.Diagnostics.FileVersionInfo.GetVersionInfo(PathAddBackslash(Application.StartupPath()) + "PharmaLibGlobal.dll").FileVersion
+        _VersionPharmaLibUtility = System.Diagnostics.FileVersionInfo.GetVersionInfo(PathAddBackslash(Application.StartupPath()) + "PharmaLibUtility.dll").FileVersion
 
         _FileNamePharmaApp = g_strExeName
 
