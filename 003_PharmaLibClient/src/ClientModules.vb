@@ -138,10 +138,11 @@ Public Module ClientModules
         If m_bExiting Then Exit Sub
         m_bExiting = True
 
-        ' 親フォームは閉じる操作を取り消して（ログアウトの確認をする）ので、閉じずに破棄する
-        If c_frmParent IsNot Nothing AndAlso Not c_frmParent.IsDisposed Then
-            c_frmParent.Dispose()
-        End If
+        ' 親フォームは閉じる操作を取り消して（ログアウトの確認をする）ので、閉じずに破棄する。
+        ' ログアウト後に再ログインすると前の親フォームも非表示で残っているので、すべて破棄する
+        For Each frmParent In Application.OpenForms.OfType(Of FrmParent)().ToList()
+            frmParent.Dispose()
+        Next
         Application.Exit()
     End Sub
 

@@ -13,7 +13,7 @@ Namespace My
         ''' <summary>
         ''' システム名
         ''' </summary>
-        Const m_strCstSystemName As String = "服薬管理システム 施設版"
+        Const m_strCstSystemName As String = "服薬管理 施設版"
         ''' <summary>
         ''' Setting.xmlのファイル名（exeと同じフォルダに置く）
         ''' </summary>
@@ -29,6 +29,8 @@ Namespace My
         Private Sub MyApplication_Startup(sender As Object, e As StartupEventArgs) Handles Me.Startup
             Try
                 ClientDefines.c_strSystemName = m_strCstSystemName
+                'このアプリケーションはCSV出力の「施設コードを含める」設定（My.Settings.bCsvExport_IncludeShisetsuCd）を持つ
+                ClientDefines.c_stuFeatures.CsvExport_IncludeShisetsuCd = True
                 ClientDefines.c_clsVersions = New ClsVersions(My.Application.Info.AssemblyName, My.Application.Info.Version.ToString())
 
                 'Setting.xmlの読み込み（exeと同じフォルダのもの、読めない場合はサーバーのもの）
