@@ -27,6 +27,14 @@ Namespace My
         ''' 起動時処理。最初のフォーム（FS0010）が読み込まれる前に、共通の設定を行う。
         ''' </summary>
         Private Sub MyApplication_Startup(sender As Object, e As StartupEventArgs) Handles Me.Startup
+            e.Cancel = Not InitApplication()
+        End Sub
+
+        ''' <summary>
+        ''' 起動時の共通設定（システム名、バージョン、Setting.xml、アップデート）
+        ''' </summary>
+        ''' <returns>False：起動を中止する（アップデートを実行した、または失敗した）</returns>
+        Friend Shared Function InitApplication() As Boolean
             Try
                 ClientDefines.c_strSystemName = m_strCstSystemName
                 'このアプリケーションはCSV出力の「施設コードを含める」設定（My.Settings.bCsvExport_IncludeShisetsuCd）を持つ
@@ -44,14 +52,15 @@ Namespace My
                     If ClientModules.AskMsgBox(String.Format("新しいバージョン（{0}）があります。アップデートしますか？", ClsUpdater.UpdateVersion)) Then
                         ClsUpdater.ExecuteUpdate()
                         'インストーラを起動したので、このアプリケーションは終了する
-                        e.Cancel = True
+                        Return False
                     End If
                 End If
             Catch ex As Exception
                 ClientModules.OutputException(Nothing, ex)
-                e.Cancel = True
+                Return False
             End Try
-        End Sub
+            Return True
+        End Function
 
     End Class
 End Namespace
