@@ -1,4 +1,3 @@
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class FS1200
 
     'フォームがコンポーネントの一覧をクリーンアップするために Dispose をオーバーライドします。
