@@ -129,4 +129,32 @@ Partial Public Class FS1400
         BindCmbWithCurrentItemKeep(Me.cmbFilterYakkyokuNameTokki, m_dicFilterHeadItems, _
                                     seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.YakkyokuName, stu.YakkyokuName))
     End Sub
+
+    ''' <summary>
+    ''' LastUpdateOPNameY choices for the special agreement list, filtered by the other three special
+    ''' agreement combos only.
+    ''' </summary>
+    Private Sub UpdateFilterLastUpdateOPNameY_Tokki()
+        Dim seqUpdateOk = GetPeriodFilteredDataForTokki()
+        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakujoNumberTokki, _
+                                                Function(stu, strComboItemKey) stu.SyohouCD = strComboItemKey)
+        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameS_Tokki, _
+                                                Function(stu, strComboItemKey) stu.LastUpdateOPNameS = strComboItemKey)
+        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakkyokuNameTokki, _
+                                                Function(stu, strComboItemKey) stu.YakkyokuName = strComboItemKey)
+
+        BindCmbWithCurrentItemKeep(Me.cmbFilterLastUpdateOPNameY_Tokki, m_dicFilterHeadItems, _
+                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameY, stu.LastUpdateOPNameY))
+    End Sub
+
+    ''' <summary>
+    ''' LastUpdateOPName choices for the in-house contact list. It is the tab's only combo, so the
+    ''' period-filtered rows are used as they are.
+    ''' </summary>
+    Private Sub UpdateFilterLastUpdateOPNameS_Contact()
+        Dim seqUpdateOk = GetPeriodFilteredDataForContact()
+
+        BindCmbWithCurrentItemKeep(Me.cmbFilterLastUpdateOPNameS_Contact, m_dicFilterHeadItems, _
+                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPName, stu.LastUpdateOPName))
+    End Sub
 End Class
