@@ -233,7 +233,7 @@ Partial Public Class FS1400
             InitCmbSort()
 
             '対象者情報
-            uscRiyousyaInf.SetRiyousyaInfo(Await GetRiyousyaInfoAsync(m_strTaisyoDate, m_strRiyousyaCD))
+            Await uscRiyousyaInf.LoadRiyousyaInfoAsync(m_strTaisyoDate, m_strRiyousyaCD)
 
             Await LoadAndDispIchiranAsync()
 

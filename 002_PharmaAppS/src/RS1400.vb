@@ -4,15 +4,12 @@
 Public Class RS1400
     Inherits GrapeCity.ActiveReports.SectionReport
 
-    ''' <summary>明細</summary>
-    Private Detail As GrapeCity.ActiveReports.SectionReportModel.Detail
-
     ''' <summary>
     ''' 一覧の表示列（DataPropertyName）をデータフィールドにし、行をデータソースにする
     ''' </summary>
     Public Sub New(ByVal dgvIchiran As DataGridView, ByVal ienRows As IEnumerable)
-        Me.Detail = New GrapeCity.ActiveReports.SectionReportModel.Detail With {.Name = "Detail", .Height = 0.3F}
-        Me.Sections.Add(Me.Detail)
+        Dim detailBand As GrapeCity.ActiveReports.SectionReportModel.Detail = Me.Sections("Detail")
+        detailBand.Height = 0.3F
 
         ' 列幅は画面の 96dpi からインチへ
         Dim sngLeft As Single = 0
@@ -22,10 +19,9 @@ Public Class RS1400
             txt.Top = 0
             txt.Width = col.Width / 96.0F
             txt.Height = 0.3F
-            Me.Detail.Controls.Add(txt)
+            detailBand.Controls.Add(txt)
             sngLeft += txt.Width
         Next
-        Me.PrintWidth = sngLeft
 
         PharmaLibClient.ClsReportManager.GenerateReportDetailBorders(Me, Color.Black, GrapeCity.ActiveReports.SectionReportModel.LineStyle.Solid)
 
