@@ -25,7 +25,8 @@ Partial Public Class FS1400
         m_strRiyousyaCD = strRiyousyaCD
         m_strTaisyoDate = strTaisyoDate
         m_strTaisyoDateOld = strTaisyoDate
-        m_dicFilterHeadItems = New Dictionary(Of String, String) From {{m_strCstFilterUnset, m_strCstFilterUnset}}
+        ' 「指定なし」はキーを空にする（絞り込まない）
+        m_dicFilterHeadItems = New Dictionary(Of String, String) From {{"", m_strCstFilterUnset}}
 
         ' 一覧はデザイナの列だけを表示する
         dgvIchiranContact.AutoGenerateColumns = False
