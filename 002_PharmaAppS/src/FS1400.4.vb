@@ -91,7 +91,7 @@ Partial Public Class FS1400
     ''' </summary>
     Private Async Function ChangeTaisyoDateAsync(ByVal dteTaisyo As Date) As Task
         m_strTaisyoDate = dteTaisyo.ToString("yyyyMMdd")
-        If Left(m_strTaisyoDate, 6) <> Left(m_strTaisyoDateOld, 6) Then
+        If m_strTaisyoDate.Substring(0, 6) <> m_strTaisyoDateOld.Substring(0, 6) Then
             Await LoadAndDispIchiranAsync()
         Else
             m_strTaisyoDateOld = m_strTaisyoDate
