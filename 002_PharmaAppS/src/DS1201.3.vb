@@ -204,7 +204,7 @@ Partial Public Class DS1201
             ' and they replace the whole list. ControlDataToDataTable matches against and appends
             ' to this list.
             strUrl = CreateApiUrl(m_strCstApiUrlGetFukuyaku, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD, m_strSyohoCD)
-            m_stuLstFukuyakuInfoData = ClsWebApi(Of StuFukuyakuInfoData).GetLstData(strUrl)
+            m_stuLstFukuyakuInfoData = ClsWebApiOfT(Of StuFukuyakuInfoData).GetLstData(strUrl)
 
         Catch ex As Exception
             Throw New Exception(String.Format(My.Resources.Resources.CM_X_Exception, "服薬時点１情報"), ex)

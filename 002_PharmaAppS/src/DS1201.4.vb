@@ -71,10 +71,10 @@ Partial Public Class DS1201
                     Else
                         strIndex = CStr(iCnt) & "1"
                     End If
-                    Dim stuLstFukuyakuInfoDataSub = From m In m_stuLstFukuyakuInfoData Where m.TimeCD = strIndex
+                    Dim stuLstFukuyakuInfoDataSub = From m In m_stuLstFukuyakuInfoData Where m.JitenCD = strIndex
 
                     If stuLstFukuyakuInfoDataSub.Count > 0 Then
-                        ' Only the first record with this TimeCD is used; an empty Josu becomes
+                        ' Only the first record with this JitenCD is used; an empty Josu becomes
                         ' "0" before conversion to Single.
                         SaveValueToDictionaly(strIndex, CType(ConvStr(stuLstFukuyakuInfoDataSub(0).Josu, "0"), Single), m_dctJiten)
                     End If
@@ -86,7 +86,7 @@ Partial Public Class DS1201
                         ' Keys run "11" to "19", "21" to "29" and "31" to "39"; for example iCnt 2
                         ' and i 5 give "25".
                         strIndex = CStr(iCnt) & CStr(i)
-                        Dim stuLstFukuyakuInfoDataSub = From m In m_stuLstFukuyakuInfoData Where m.TimeCD = strIndex
+                        Dim stuLstFukuyakuInfoDataSub = From m In m_stuLstFukuyakuInfoData Where m.JitenCD = strIndex
 
                         If stuLstFukuyakuInfoDataSub.Count > 0 Then
                             SaveValueToDictionaly(strIndex, CType(ConvStr(stuLstFukuyakuInfoDataSub(0).Josu, "0"), Single), m_dctJiten)
@@ -108,11 +108,11 @@ Partial Public Class DS1201
         Try
             '利用者台帳ヘッダデータ取得
             strGetApiUrl = CreateApiUrl(m_strCstApiUrlGetRiyousya, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD)
-            m_stuLstRiyousyaDaicho = ClsWebApi(Of StuRiyousyaIchiranData).GetLstData(strGetApiUrl)
+            m_stuLstRiyousyaDaicho = ClsWebApiOfT(Of StuRiyousyaIchiranData).GetLstData(strGetApiUrl)
 
             'ApiUrl作成し処方箋データ取得
             strGetApiUrl = CreateApiUrl(m_strCstApiUrlGetSyohosen, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD)
-            m_stuLstSyohosenInfData = ClsWebApi(Of StuSyohosenInfData).GetLstData(strGetApiUrl)
+            m_stuLstSyohosenInfData = ClsWebApiOfT(Of StuSyohosenInfData).GetLstData(strGetApiUrl)
 
             ' Defaults to the first returned sheet only when no code is selected yet, so this must
             ' follow the sheet load.
@@ -122,7 +122,7 @@ Partial Public Class DS1201
 
             '処方元医療機関コード取得
             strGetApiUrl = CreateApiUrl(cGetWebAPIAdd5, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD)
-            m_stuLsIryoukikanInfData = ClsWebApi(Of StuIryoukikanInfData).GetLstData(strGetApiUrl)
+            m_stuLsIryoukikanInfData = ClsWebApiOfT(Of StuIryoukikanInfData).GetLstData(strGetApiUrl)
 
             ' Runs after m_strSyohoCD has its default.
             GetFukuyaku1RecordDataFromDatabase()
@@ -216,7 +216,7 @@ Partial Public Class DS1201
             Dim strSyohoCodeMax As String = ""
 
             strGetApiUrl = CreateApiUrl(m_strCstApiUrlGetSyohoCodeMax, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD)
-            lstGetValuesData = ClsWebApi(Of StuGetValuesData).GetLstData(strGetApiUrl)
+            lstGetValuesData = ClsWebApiOfT(Of StuGetValuesData).GetLstData(strGetApiUrl)
 
             If lstGetValuesData.Count > 0 Then
                 ' Only the first returned row is read; with no rows the empty string makes the
