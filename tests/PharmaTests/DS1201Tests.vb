@@ -92,6 +92,9 @@ Public Class DS1201Tests
                 Assert.Equal(Of Decimal?)(28D, Find(Of GcNumber)(dlg, "gccNumNissu").Value)
                 Assert.Equal(Of Date?)(New Date(2026, 12, 28), Find(Of GcDate)(dlg, "GdtFukuEd").Value)
                 Assert.Equal("1341234561", Find(Of ComboBox)(dlg, "cbxSyohoYak").SelectedValue)
+                ' 編集していなければ戻るはそのまま閉じる
+                Find(Of Button)(dlg, "btnBack").PerformClick()
+                Assert.False(dlg.Visible)
             End Sub))
     End Sub
 
@@ -168,7 +171,7 @@ Public Class DS1201Tests
 
     <Fact>
     Public Sub ChangingTheDays_MovesTheEndDate()
-        Assert.Empty(Run("0005", m_strCstTaisyo, "",
+        Dim lstTexts = Run("0005", m_strCstTaisyo, "",
             Sub(dlg)
                 Dim gccNissu = Find(Of GcNumber)(dlg, "gccNumNissu")
                 gccNissu.Value = 10
@@ -179,7 +182,10 @@ Public Class DS1201Tests
                 Find(Of GcDate)(dlg, "GdtFukuEd").Value = New Date(2026, 12, 31)
                 Assert.Equal(Of Decimal?)(31D, gccNissu.Value)
                 Assert.Equal(31, Find(Of GrapeCity.Win.Bars.GcTrackBar)(dlg, "GtbNissu").Maximum)
-            End Sub))
+                Find(Of Button)(dlg, "btnBack").PerformClick()
+            End Sub)
+        ' 編集したので戻るは破棄を確かめる
+        Assert.Equal({"編集中の内容は破棄されます。よろしいですか？"}, lstTexts)
     End Sub
 
 End Class
