@@ -1,6 +1,5 @@
 Imports System.Reflection
 Imports Xunit
-Imports GrapeCity.Win.Editors
 Imports PharmaAppS
 Imports PharmaLibClient
 Imports PharmaLibClient.ClientDefines
@@ -48,33 +47,24 @@ Public Class DS1201Tests
         End Using
     End Function
 
-    Private Shared Function Find(Of T As Control)(ctl As Control, strName As String) As T
-        Return CType(ctl.Controls.Find(strName, True).Single(), T)
-    End Function
-
     Private Shared Sub RaiseOn(ctl As Control, strMethod As String)
         GetType(Control).GetMethod(strMethod, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
     End Sub
 
     ''' <summary>一覧の行を選んでクリックする</summary>
     Private Shared Sub ClickRow(dlg As DS1201, nRow As Integer)
-        Dim dgv = Find(Of DataGridView)(dlg, "dgvYakujo")
-        dgv.CurrentCell = dgv.Rows(nRow).Cells("colNo")
-        RaiseOn(dgv, "OnClick")
+        dlg.dgvYakujo.CurrentCell = dlg.dgvYakujo.Rows(nRow).Cells("colNo")
+        RaiseOn(dlg.dgvYakujo, "OnClick")
     End Sub
 
     ''' <summary>一覧の処方コード</summary>
     Private Shared Function Codes(dlg As DS1201) As String()
-        Return Find(Of DataGridView)(dlg, "dgvYakujo").Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("colYakujouNo").Value)).ToArray()
+        Return dlg.dgvYakujo.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("colYakujouNo").Value)).ToArray()
     End Function
 
     ''' <summary>チェックされている時点</summary>
     Private Shared Function Checked(dlg As DS1201) As String()
         Return DialogAnswerer.AllControls(dlg).OfType(Of CheckBox).Where(Function(c) c.Checked).Select(Function(c) c.Name).OrderBy(Function(s) s, StringComparer.Ordinal).ToArray()
-    End Function
-
-    Private Shared Function IsUpdate(dlg As DS1201) As Boolean
-        Return CBool(GetType(DS1201).GetProperty("isUpdate", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg))
     End Function
 
     ''' <summary>サーバーにある利用者の処方箋</summary>
@@ -89,11 +79,11 @@ Public Class DS1201Tests
             Sub(dlg)
                 Assert.Equal({"20261201001", "20261210001"}, Codes(dlg))
                 Assert.Equal({"chkTeiki夕食_後", "chkTeiki朝食_後"}, Checked(dlg))
-                Assert.Equal(Of Decimal?)(28D, Find(Of GcNumber)(dlg, "gccNumNissu").Value)
-                Assert.Equal(Of Date?)(New Date(2026, 12, 28), Find(Of GcDate)(dlg, "GdtFukuEd").Value)
-                Assert.Equal("1341234561", Find(Of ComboBox)(dlg, "cbxSyohoYak").SelectedValue)
+                Assert.Equal(Of Decimal?)(28D, dlg.gccNumNissu.Value)
+                Assert.Equal(Of Date?)(New Date(2026, 12, 28), dlg.GdtFukuEd.Value)
+                Assert.Equal("1341234561", dlg.cbxSyohoYak.SelectedValue)
                 ' 編集していなければ戻るはそのまま閉じる
-                Find(Of Button)(dlg, "btnBack").PerformClick()
+                dlg.btnBack.PerformClick()
                 Assert.False(dlg.Visible)
             End Sub))
     End Sub
@@ -104,7 +94,7 @@ Public Class DS1201Tests
             Sub(dlg)
                 ClickRow(dlg, 1)
                 Assert.Equal({"chkTeiki寝る前"}, Checked(dlg))
-                Assert.Equal(Of Decimal?)(14D, Find(Of GcNumber)(dlg, "gccNumNissu").Value)
+                Assert.Equal(Of Decimal?)(14D, dlg.gccNumNissu.Value)
             End Sub))
     End Sub
 
@@ -113,9 +103,9 @@ Public Class DS1201Tests
         ' 12/1 には 20261201001 があるので次は 002。入力中は一覧を選べない
         Assert.Empty(Run("0001", "20261201", "",
             Sub(dlg)
-                Find(Of Button)(dlg, "btnYakujoAdd").PerformClick()
+                dlg.btnYakujoAdd.PerformClick()
                 Assert.Equal({"20261201001", "20261201002"}, Codes(dlg))
-                Assert.False(Find(Of DataGridView)(dlg, "dgvYakujo").Enabled)
+                Assert.False(dlg.dgvYakujo.Enabled)
             End Sub))
     End Sub
 
@@ -126,10 +116,10 @@ Public Class DS1201Tests
         Dim lstTexts = Run("0003", m_strCstTaisyo, "20261201001",
             Sub(dlg)
                 ClickRow(dlg, 0)
-                Find(Of CheckBox)(dlg, "chkTeiki朝食_後").Checked = True
-                Find(Of TextBox)(dlg, "tbxTokkijiko").Text = "朝食後を追加"
-                Find(Of Button)(dlg, "btnSave").PerformClick()
-                bUpdate = IsUpdate(dlg)
+                dlg.chkTeiki朝食_後.Checked = True
+                dlg.tbxTokkijiko.Text = "朝食後を追加"
+                dlg.btnSave.PerformClick()
+                bUpdate = dlg.isUpdate
             End Sub, DialogResult.Yes, DialogResult.OK)
         Assert.Equal({"保存します。よろしいですか？", "保存しました。"}, lstTexts)
         Assert.True(bUpdate)
@@ -139,7 +129,7 @@ Public Class DS1201Tests
         Assert.Empty(Run("0003", m_strCstTaisyo, "20261201001",
             Sub(dlg)
                 Assert.Equal({"chkTeiki寝る前", "chkTeiki朝食_前", "chkTeiki朝食_後"}, Checked(dlg))
-                Assert.Equal("朝食後を追加", Find(Of TextBox)(dlg, "tbxTokkijiko").Text)
+                Assert.Equal("朝食後を追加", dlg.tbxTokkijiko.Text)
             End Sub))
     End Sub
 
@@ -148,8 +138,8 @@ Public Class DS1201Tests
         Dim lstTexts = Run("0002", m_strCstTaisyo, "20261201001",
             Sub(dlg)
                 ClickRow(dlg, 0)
-                Find(Of GcDate)(dlg, "GdtFukuEd").Value = New Date(2026, 11, 30)
-                Find(Of Button)(dlg, "btnSave").PerformClick()
+                dlg.GdtFukuEd.Value = New Date(2026, 11, 30)
+                dlg.btnSave.PerformClick()
             End Sub)
         Assert.Equal({"内服薬 服薬終了日は服薬開始日以降の日付を入力してください。"}, lstTexts)
         Assert.Equal("20261228", Sheets("0002").Single().SEdate)
@@ -160,9 +150,9 @@ Public Class DS1201Tests
         Dim bUpdate As Boolean
         Dim lstTexts = Run("0004", m_strCstTaisyo, "",
             Sub(dlg)
-                Find(Of Button)(dlg, "btnYakujoDelete").PerformClick()
+                dlg.btnYakujoDelete.PerformClick()
                 Assert.Empty(Codes(dlg))
-                bUpdate = IsUpdate(dlg)
+                bUpdate = dlg.isUpdate
             End Sub, DialogResult.Yes)
         Assert.Single(lstTexts)
         Assert.True(bUpdate)
@@ -173,16 +163,15 @@ Public Class DS1201Tests
     Public Sub ChangingTheDays_MovesTheEndDate()
         Dim lstTexts = Run("0005", m_strCstTaisyo, "",
             Sub(dlg)
-                Dim gccNissu = Find(Of GcNumber)(dlg, "gccNumNissu")
-                gccNissu.Value = 10
-                RaiseOn(gccNissu, "OnLostFocus")
-                Assert.Equal(Of Date?)(New Date(2026, 12, 10), Find(Of GcDate)(dlg, "GdtFukuEd").Value)
-                Assert.Equal(10, Find(Of GrapeCity.Win.Bars.GcTrackBar)(dlg, "GtbNissu").Value)
+                dlg.gccNumNissu.Value = 10
+                RaiseOn(dlg.gccNumNissu, "OnLostFocus")
+                Assert.Equal(Of Date?)(New Date(2026, 12, 10), dlg.GdtFukuEd.Value)
+                Assert.Equal(10, dlg.GtbNissu.Value)
                 ' 終了日を動かすと日数が変わる（30日を超えるとスライダーの最大も広がる）
-                Find(Of GcDate)(dlg, "GdtFukuEd").Value = New Date(2026, 12, 31)
-                Assert.Equal(Of Decimal?)(31D, gccNissu.Value)
-                Assert.Equal(31, Find(Of GrapeCity.Win.Bars.GcTrackBar)(dlg, "GtbNissu").Maximum)
-                Find(Of Button)(dlg, "btnBack").PerformClick()
+                dlg.GdtFukuEd.Value = New Date(2026, 12, 31)
+                Assert.Equal(Of Decimal?)(31D, dlg.gccNumNissu.Value)
+                Assert.Equal(31, dlg.GtbNissu.Maximum)
+                dlg.btnBack.PerformClick()
             End Sub)
         ' 編集したので戻るは破棄を確かめる
         Assert.Equal({"編集中の内容は破棄されます。よろしいですか？"}, lstTexts)
