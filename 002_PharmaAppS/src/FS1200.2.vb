@@ -291,7 +291,7 @@ Partial Public Class FS1200
     ''' <remarks></remarks>
     Public Sub DisableInputCtrlAndContact()
         If m_dtbTT_処方箋情報.Rows Is Nothing OrElse m_dtbTT_処方箋情報.Rows.Count = 0 Then
-            tbxRenrakuJiko.ReadOnly = False
+            tbxRenrakuJiko.ReadOnly = True
         Else
             tbxRenrakuJiko.ReadOnly = False
         End If
@@ -363,7 +363,7 @@ Partial Public Class FS1200
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Async Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
 
             'チェック処理
@@ -379,7 +379,7 @@ Partial Public Class FS1200
             m_bIsSaved = True
 
             '保存処理
-            PostDataAsync()
+            Await PostDataAsync()
 
             '例外処理
         Catch ex As Exception
