@@ -479,7 +479,8 @@ Partial Public Class FS1200
 
             ' Index 0 is the all-prescriptions entry: both contact boxes become read-only and the
             ' pharmacy code is cleared. In single mode only tbxRenrakuJikoStoY is made editable,
-            ' and tbxRenrakuJikoYtoS keeps its current ReadOnly state.
+            ' tbxRenrakuJikoYtoS keeps its current ReadOnly state, and the pharmacy code is the
+            ' chosen prescription's.
             If cmbSyohosenNo.SelectedIndex = 0 Then
                 m_bIsAllMode = True
                 tbxRenrakuJikoStoY.ReadOnly = True
@@ -488,6 +489,7 @@ Partial Public Class FS1200
             Else
                 m_bIsAllMode = False
                 tbxRenrakuJikoStoY.ReadOnly = False
+                m_strYakkyokuCD = m_dtSyohouCodes(cmbSyohosenNo.SelectedIndex).etc1
             End If
             'テーブルからコントロールへの格納
             SetDataTableToControlsAll()
