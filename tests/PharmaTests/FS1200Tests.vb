@@ -106,4 +106,27 @@ Public Class FS1200Tests
         Assert.True(Find(Of TextBox)(frm, "tbxRenrakuJikoYtoS").ReadOnly)
         Assert.Equal("", tbxStoY.Text)
     End Sub
+
+    <Fact>
+    Public Sub SyohouInputButton_OpensDS1201ForTheChosenPrescription()
+        Dim frm = OpenFS1200("20261215")
+        Dim cmb = Find(Of ComboBox)(frm, "cmbSyohosenNo")
+        cmb.SelectedIndex = 2
+        Raise(cmb, "OnSelectionChangeCommitted")
+        m_dlg.Dispose()   ' DS1201 はこのテストの答えで閉じる
+        Dim dteSyohou As Date? = Nothing
+        Using New DialogAnswerer(Sub(dlg)
+                                     ' 処方日は選んだ処方（20261210001）のもの
+                                     Dim gdt = Find(Of GrapeCity.Win.Editors.GcDate)(Assert.IsType(Of DS1201)(dlg), "GdtSyohou")
+                                     Dim dteLimit = Date.Now.AddSeconds(10)
+                                     Do While Not gdt.Value.HasValue AndAlso Date.Now < dteLimit
+                                         Application.DoEvents()
+                                     Loop
+                                     dteSyohou = gdt.Value
+                                     dlg.Close()
+                                 End Sub)
+            Find(Of Button)(frm, "btnSyohouInput").PerformClick()
+        End Using
+        Assert.Equal(New Date?(New Date(2026, 12, 10)), dteSyohou)
+    End Sub
 End Class
