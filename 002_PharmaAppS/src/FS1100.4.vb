@@ -131,7 +131,7 @@ Partial Public Class FS1100
     ''' <summary>
     ''' かな絞り込みの変更
     ''' </summary>
-    Private Sub uscKanaFilter1_FilterChanged(sender As Object, e As EventArgs) Handles uscKanaFilter1.FilterChanged
+    Private Sub uscKanaFilter1_KanaChanged(sender As Object, e As EventArgs) Handles uscKanaFilter1.KanaChanged
         DispFirstPage()
     End Sub
 
@@ -245,8 +245,7 @@ Partial Public Class FS1100
             m_bPagerUpdating = False
         End Try
 
-        Dim nNowPage As Integer = Math.Max(uscPager1.NowPage, 1)
-        Return lstAll.Skip((nNowPage - 1) * uscPager1.RecordsPerPage).Take(uscPager1.RecordsPerPage).ToList()
+        Return uscPager1.GetNowPageItems(lstAll)
     End Function
 
     ''' <summary>
