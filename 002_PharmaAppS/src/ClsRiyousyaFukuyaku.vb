@@ -61,28 +61,42 @@ Public Class ClsRiyousyaFukuyaku
         DispNo = CStr(stu.No)
         DispRiyouKanaNm = RiyouKana & vbCrLf & RiyouNm
 
-        DispFJiten起床時 = If(stu.FJitenKisyou, "")
-        DispFJiten朝食_前 = If(stu.FJitenAsa1, "")
-        DispFJiten朝食_直前 = If(stu.FJitenAsa4, "")
-        DispFJiten朝食_間 = If(stu.FJitenAsa3, "")
-        DispFJiten朝食_直後 = If(stu.FJitenAsa5, "")
-        DispFJiten朝食_後 = If(stu.FJitenAsa2, "")
-        DispFJiten朝食_他 = If(stu.FJitenAsa9, "")
-        DispFJiten昼食_前 = If(stu.FJitenHiru1, "")
-        DispFJiten昼食_直前 = If(stu.FJitenHiru4, "")
-        DispFJiten昼食_間 = If(stu.FJitenHiru3, "")
-        DispFJiten昼食_直後 = If(stu.FJitenHiru5, "")
-        DispFJiten昼食_後 = If(stu.FJitenHiru2, "")
-        DispFJiten昼食_他 = If(stu.FJitenHiru9, "")
-        DispFJiten夕食_前 = If(stu.FJitenYuu1, "")
-        DispFJiten夕食_直前 = If(stu.FJitenYuu4, "")
-        DispFJiten夕食_間 = If(stu.FJitenYuu3, "")
-        DispFJiten夕食_直後 = If(stu.FJitenYuu5, "")
-        DispFJiten夕食_後 = If(stu.FJitenYuu2, "")
-        DispFJiten夕食_他 = If(stu.FJitenYuu9, "")
-        DispFJiten寝る前 = If(stu.FJitenNeru, "")
-        DispFJitenその他 = If(stu.FJitenSonota, "")
+        DispFJiten起床時 = ConvFJitenToMark(stu.FJitenKisyou)
+        DispFJiten朝食_前 = ConvFJitenToMark(stu.FJitenAsa1)
+        DispFJiten朝食_直前 = ConvFJitenToMark(stu.FJitenAsa4)
+        DispFJiten朝食_間 = ConvFJitenToMark(stu.FJitenAsa3)
+        DispFJiten朝食_直後 = ConvFJitenToMark(stu.FJitenAsa5)
+        DispFJiten朝食_後 = ConvFJitenToMark(stu.FJitenAsa2)
+        DispFJiten朝食_他 = ConvFJitenToMark(stu.FJitenAsa9)
+        DispFJiten昼食_前 = ConvFJitenToMark(stu.FJitenHiru1)
+        DispFJiten昼食_直前 = ConvFJitenToMark(stu.FJitenHiru4)
+        DispFJiten昼食_間 = ConvFJitenToMark(stu.FJitenHiru3)
+        DispFJiten昼食_直後 = ConvFJitenToMark(stu.FJitenHiru5)
+        DispFJiten昼食_後 = ConvFJitenToMark(stu.FJitenHiru2)
+        DispFJiten昼食_他 = ConvFJitenToMark(stu.FJitenHiru9)
+        DispFJiten夕食_前 = ConvFJitenToMark(stu.FJitenYuu1)
+        DispFJiten夕食_直前 = ConvFJitenToMark(stu.FJitenYuu4)
+        DispFJiten夕食_間 = ConvFJitenToMark(stu.FJitenYuu3)
+        DispFJiten夕食_直後 = ConvFJitenToMark(stu.FJitenYuu5)
+        DispFJiten夕食_後 = ConvFJitenToMark(stu.FJitenYuu2)
+        DispFJiten夕食_他 = ConvFJitenToMark(stu.FJitenYuu9)
+        DispFJiten寝る前 = ConvFJitenToMark(stu.FJitenNeru)
+        DispFJitenその他 = ConvFJitenToMark(stu.FJitenSonota)
     End Sub
+
+    ''' <summary>服薬時点の状態コード → 表示記号（凡例：服薬〇、内服済●、一部内服済▲、中止×）</summary>
+    Private Shared ReadOnly m_dicFJitenMark As New Dictionary(Of String, String) From {
+        {"0", "〇"}, {"1", "●"}, {"2", "▲"}, {"9", "×"}}
+
+    ''' <summary>
+    ''' 状態コードを表示記号にする。空（予定なし）は空、表にないコードはそのまま
+    ''' </summary>
+    Private Shared Function ConvFJitenToMark(strStatus As String) As String
+        If String.IsNullOrEmpty(strStatus) Then Return ""
+        Dim strMark As String = Nothing
+        If m_dicFJitenMark.TryGetValue(strStatus, strMark) Then Return strMark
+        Return strStatus
+    End Function
 
     ''' <summary>
     ''' 処方ごとの連絡事項を改行で連結する（空の連絡事項は除く）

@@ -11,6 +11,7 @@ Public Class FS0020
     Private Sub FS0020_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' 例: AddMenuButton("画面名", Sub() ClientDefines.c_frmParent.SetForm(New FSxxxx, New FrmParent.ClsFormSetting(True)))
+            AddMenuButton("服薬時点（入居者一覧）", Sub() ClientDefines.c_frmParent.SetForm(New FS1100, New FrmParent.ClsFormSetting(True)))
         Catch ex As Exception
             ClientModules.OutputException(Me, ex)
         End Try
