@@ -83,12 +83,13 @@ Partial Public Class FS1200
                 Exit Sub
             End If
 
-            Dim dlg As New DS1201(m_strRiyousyaCD, m_strTaisyoDate, ConvStr(cmbSyohosenNo.SelectedValue, ""))
-            ClientDefines.c_frmParent.SetDialog(Me, dlg)
+            Using dlg As New DS1201(m_strRiyousyaCD, m_strTaisyoDate, ConvStr(cmbSyohosenNo.SelectedValue, ""))
+                ClientDefines.c_frmParent.SetDialog(Me, dlg)
 
-            If dlg.isUpdate Then
-                LoadTaisyoDateData()
-            End If
+                If dlg.isUpdate Then
+                    LoadTaisyoDateData()
+                End If
+            End Using
 
             '例外処理
         Catch ex As Exception
