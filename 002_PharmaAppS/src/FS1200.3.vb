@@ -28,10 +28,12 @@ Partial Public Class FS1200
     ''' <summary>
     ''' 画面表示時、対象日のデータを読み込んで表示する
     ''' </summary>
-    Private Sub FS1200_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Async Sub FS1200_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             InitGcCalendarRange(gccCalendar)
             LoadTaisyoDateData()
+            '対象者情報
+            Await UscRiyousyaInfo.LoadRiyousyaInfoAsync(m_strTaisyoDate, m_strRiyousyaCD)
             RaiseEvent Loaded(Me, EventArgs.Empty)
 
             '例外処理
