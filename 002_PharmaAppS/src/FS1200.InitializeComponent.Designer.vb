@@ -688,8 +688,8 @@ Partial Class FS1200
         Me.lblRenrakuStoY_Title.Size = New System.Drawing.Size(300, 22)
         Me.lblRenrakuStoY_Title.Text = "連絡事項（施設→薬局）"
         Me.lblRenrakuStoY_Title.Name = "lblRenrakuStoY_Title"
-        Me.gccLblRenrakuJikoStoY_Cnt.Location = New System.Drawing.Point(330, 0)
-        Me.gccLblRenrakuJikoStoY_Cnt.Size = New System.Drawing.Size(90, 20)
+        Me.gccLblRenrakuJikoStoY_Cnt.Location = New System.Drawing.Point(280, 0)
+        Me.gccLblRenrakuJikoStoY_Cnt.Size = New System.Drawing.Size(140, 20)
         Me.gccLblRenrakuJikoStoY_Cnt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.gccLblRenrakuJikoStoY_Cnt.Name = "gccLblRenrakuJikoStoY_Cnt"
         Me.tbxRenrakuJikoStoY.Location = New System.Drawing.Point(0, 24)
@@ -701,8 +701,8 @@ Partial Class FS1200
         Me.lblRenrakuYtoS_Title.Size = New System.Drawing.Size(300, 22)
         Me.lblRenrakuYtoS_Title.Text = "連絡事項（薬局→施設）"
         Me.lblRenrakuYtoS_Title.Name = "lblRenrakuYtoS_Title"
-        Me.gccLblRenrakuJikoYtoS_Cnt.Location = New System.Drawing.Point(330, 112)
-        Me.gccLblRenrakuJikoYtoS_Cnt.Size = New System.Drawing.Size(90, 20)
+        Me.gccLblRenrakuJikoYtoS_Cnt.Location = New System.Drawing.Point(280, 112)
+        Me.gccLblRenrakuJikoYtoS_Cnt.Size = New System.Drawing.Size(140, 20)
         Me.gccLblRenrakuJikoYtoS_Cnt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.gccLblRenrakuJikoYtoS_Cnt.Name = "gccLblRenrakuJikoYtoS_Cnt"
         Me.tbxRenrakuJikoYtoS.Location = New System.Drawing.Point(0, 136)
@@ -715,8 +715,8 @@ Partial Class FS1200
         Me.lblRenrakujikoTitle.Size = New System.Drawing.Size(300, 22)
         Me.lblRenrakujikoTitle.Text = "施設内連絡事項"
         Me.lblRenrakujikoTitle.Name = "lblRenrakujikoTitle"
-        Me.gccLblRenrakuJikoCnt.Location = New System.Drawing.Point(330, 224)
-        Me.gccLblRenrakuJikoCnt.Size = New System.Drawing.Size(90, 20)
+        Me.gccLblRenrakuJikoCnt.Location = New System.Drawing.Point(280, 224)
+        Me.gccLblRenrakuJikoCnt.Size = New System.Drawing.Size(140, 20)
         Me.gccLblRenrakuJikoCnt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.gccLblRenrakuJikoCnt.Name = "gccLblRenrakuJikoCnt"
         Me.tbxRenrakuJiko.Location = New System.Drawing.Point(0, 248)
@@ -728,8 +728,8 @@ Partial Class FS1200
         Me.lblMemoTitle.Size = New System.Drawing.Size(300, 22)
         Me.lblMemoTitle.Text = "メモ"
         Me.lblMemoTitle.Name = "lblMemoTitle"
-        Me.gccLblMemoCnt.Location = New System.Drawing.Point(330, 336)
-        Me.gccLblMemoCnt.Size = New System.Drawing.Size(90, 20)
+        Me.gccLblMemoCnt.Location = New System.Drawing.Point(280, 336)
+        Me.gccLblMemoCnt.Size = New System.Drawing.Size(140, 20)
         Me.gccLblMemoCnt.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.gccLblMemoCnt.Name = "gccLblMemoCnt"
         Me.tbxMemo.Location = New System.Drawing.Point(0, 360)
