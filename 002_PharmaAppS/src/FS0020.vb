@@ -11,6 +11,9 @@ Public Class FS0020
     Private Sub FS0020_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             ' 例: AddMenuButton("画面名", Sub() ClientDefines.c_frmParent.SetForm(New FSxxxx, New FrmParent.ClsFormSetting(True)))
+            AddMenuButton("利用者台帳", Sub() ClientDefines.c_frmParent.SetForm(New FS9010, New FrmParent.ClsFormSetting(True)))
+            AddMenuButton("バイタル測定項目", Sub() ClientDefines.c_frmParent.SetForm(New FS9040, New FrmParent.ClsFormSetting(True)))
+            AddMenuButton("関連薬局", Sub() ClientDefines.c_frmParent.SetForm(New FS9050, New FrmParent.ClsFormSetting(True)))
         Catch ex As Exception
             ClientModules.OutputException(Me, ex)
         End Try
