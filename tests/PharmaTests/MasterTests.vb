@@ -33,12 +33,14 @@ Public Class MasterTests
         Loop
     End Sub
 
-    ''' <summary>btn で開いたダイアログに actDialog を行い、続くメッセージは Yes（確認）、OK の順に答える。開いたダイアログの本文を返す</summary>
-    Private Shared Function OpenDialog(Of T As Form)(btn As Button, actDialog As Action(Of T)) As List(Of String)
+    ''' <summary>btn で開いたダイアログに actDialog を行い、続くメッセージには enmAnswers（既定は Yes（確認）、OK）の順に答える。開いたダイアログの本文を返す</summary>
+    Private Shared Function OpenDialog(Of T As Form)(btn As Button, actDialog As Action(Of T), ParamArray enmAnswers As DialogResult()) As List(Of String)
         ' タイマーの Tick の中では次のタイマーが動かないので、操作はダイアログのメッセージループで行う
-        Using ans As New DialogAnswerer(Sub(f) f.BeginInvoke(New MethodInvoker(Sub() actDialog(CType(f, T)))),
-                                        Sub(f) DialogAnswerer.PressButton(f, DialogResult.Yes),
-                                        Sub(f) DialogAnswerer.PressButton(f, DialogResult.OK))
+        Dim lstActions As New List(Of Action(Of Form)) From {Sub(f) f.BeginInvoke(New MethodInvoker(Sub() actDialog(CType(f, T))))}
+        For Each enmAnswer In If(enmAnswers.Length = 0, {DialogResult.Yes, DialogResult.OK}, enmAnswers)
+            lstActions.Add(Sub(f) DialogAnswerer.PressButton(f, enmAnswer))
+        Next
+        Using ans As New DialogAnswerer(lstActions.ToArray())
             btn.PerformClick()
             Return ans.Texts
         End Using
@@ -48,6 +50,7 @@ Public Class MasterTests
     Private Shared Sub SaveAndWait(dlg As Form)
         CType(dlg.Controls.Find("btnSave", True)(0), Button).PerformClick()
         WaitUntil(Function() Not dlg.Visible)
+        If dlg.Visible Then dlg.Close()
     End Sub
 
     Private Shared Function Rows(Of T)(dgv As DataGridView) As List(Of T)
@@ -85,6 +88,47 @@ Public Class MasterTests
                                                          End Sub)
         Assert.Contains("氏名（姓）", lstTexts(1))
         Assert.Equal(nCount, Residents().Count)
+    End Sub
+
+    <Fact>
+    Public Sub FS9040_MaxBelowMinIsRefused_ValidChangeIsSaved()
+        Dim frm = OpenFromMenu(Of FS9040)("バイタル測定項目")
+        Dim Items = Function() Rows(Of StuVitaiJiyuKmk)(frm.dgvIchiran)
+        Dim nRow = Items().FindIndex(Function(v) v.Key = "T01")   ' 体温 34～42
+        frm.dgvIchiran.CurrentCell = frm.dgvIchiran.Rows(nRow).Cells(0)
+
+        Dim lstTexts = OpenDialog(Of DS9041)(frm.btnEdit, Sub(d)
+                                                              d.gccNumMaxVal.Value = 30D
+                                                              d.btnSave.PerformClick()
+                                                              d.gccNumMaxVal.Value = 43D
+                                                              SaveAndWait(d)
+                                                          End Sub, DialogResult.OK, DialogResult.Yes, DialogResult.OK)
+        Assert.StartsWith("最大値は最小値より大きい", lstTexts(1))
+        Assert.Equal(43.0F, Items()(nRow).MaxVal)
+    End Sub
+
+    <Fact>
+    Public Sub FS9050_PharmacyFoundByPartOfName_LinksTwoResidents_IsListed()
+        Dim frm = OpenFromMenu(Of FS9050)("関連薬局")
+        OpenDialog(Of DS9051)(frm.btnNew, Sub(d)
+                                              d.gccTbxSrcIryouKName.Focus()   ' 薬局名は LostFocus で検索条件になる
+                                              d.gccTbxSrcIryouKName.Text = "ひかり"
+                                              d.btnSearch.Focus()
+                                              d.btnSearch.PerformClick()
+                                              WaitUntil(Function() d.lstYakkyoku.Items.Count > 0)
+                                              d.lstYakkyoku.SelectedIndex = 0
+                                              d.btnSentaku.PerformClick()
+                                              d.TabControl1.SelectedIndex = 1   ' 利用者のタブ
+                                              For i = 0 To 1
+                                                  CType(d.dgvAllRiyousya.Rows(i).DataBoundItem, DataRowView).Row("Checked") = True
+                                              Next
+                                              d.btnAddSel.PerformClick()
+                                              SaveAndWait(d)
+                                          End Sub)
+        Dim stuYakkyoku = Rows(Of StuYakkyokuInfData)(frm.dgvIchiran).Single(Function(y) y.IryouKNm.Contains("ひかり"))
+        Dim lstLinked = ClsWebApiOfT(Of StuRiyousyaIchiranData).GetLstData(ClientModules.CreateApiUrl(
+            "AC9050/GetYakkyokuRiyousyaIchiran?Tdate={0}&SCode={1}&ICode={2}", Date.Now.ToString("yyyyMMdd"), c_strKikanCode, stuYakkyoku.IryouKCD))
+        Assert.Equal(2, lstLinked.Count)
     End Sub
 
 End Class
