@@ -13,7 +13,7 @@ if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:97
 fi
 RUNHOME=$(mktemp -d)
-HOME=$RUNHOME mono $TESTBIN/xunit.console.exe $TESTBIN/PharmaTests.dll -noshadow -parallel none "$@" 2>&1 | tee ./xunit.out
+HOME=$RUNHOME timeout 1800 mono $TESTBIN/xunit.console.exe $TESTBIN/PharmaTests.dll -noshadow -noappdomain -parallel none "$@" 2>&1 | tee ./xunit.out
 rc=${PIPESTATUS[0]}
 [ -n "$xvfb_pid" ] && { kill "$xvfb_pid"; wait "$xvfb_pid" 2>/dev/null; }
 rm -rf "$RUNHOME"

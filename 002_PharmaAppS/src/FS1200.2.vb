@@ -291,7 +291,7 @@ Partial Public Class FS1200
     ''' <remarks></remarks>
     Public Sub DisableInputCtrlAndContact()
         If m_dtbTT_処方箋情報.Rows Is Nothing OrElse m_dtbTT_処方箋情報.Rows.Count = 0 Then
-            tbxRenrakuJiko.ReadOnly = False
+            tbxRenrakuJiko.ReadOnly = True
         Else
             tbxRenrakuJiko.ReadOnly = False
         End If
@@ -363,7 +363,7 @@ Partial Public Class FS1200
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Async Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Try
 
             'チェック処理
@@ -379,7 +379,7 @@ Partial Public Class FS1200
             m_bIsSaved = True
 
             '保存処理
-            PostDataAsync()
+            Await PostDataAsync()
 
             '例外処理
         Catch ex As Exception
@@ -479,7 +479,8 @@ Partial Public Class FS1200
 
             ' Index 0 is the all-prescriptions entry: both contact boxes become read-only and the
             ' pharmacy code is cleared. In single mode only tbxRenrakuJikoStoY is made editable,
-            ' and tbxRenrakuJikoYtoS keeps its current ReadOnly state.
+            ' tbxRenrakuJikoYtoS keeps its current ReadOnly state, and the pharmacy code is the
+            ' chosen prescription's.
             If cmbSyohosenNo.SelectedIndex = 0 Then
                 m_bIsAllMode = True
                 tbxRenrakuJikoStoY.ReadOnly = True
@@ -488,6 +489,7 @@ Partial Public Class FS1200
             Else
                 m_bIsAllMode = False
                 tbxRenrakuJikoStoY.ReadOnly = False
+                m_strYakkyokuCD = m_dtSyohouCodes(cmbSyohosenNo.SelectedIndex).etc1
             End If
             'テーブルからコントロールへの格納
             SetDataTableToControlsAll()
