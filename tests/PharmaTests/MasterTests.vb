@@ -6,11 +6,15 @@ Imports PharmaLibGlobal
 
 ''' <summary>002 マスタ：メニューから一覧(FS9010/FS9040/FS9050)を開き、ダイアログ(DS9011/DS9041/DS9051)でスタンドインに保存する</summary>
 Public Class MasterTests
-    Implements IClassFixture(Of StandInServer)
+    Implements IClassFixture(Of StandInServer), IDisposable
 
     Public Sub New(srv As StandInServer)
         c_strApiBaseUrl = srv.BaseUrl
         Assert.True(ClientModules.Login("0001", "demo1234", "demo", GlobalDefines.EnmAppType.mtAuApp))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If c_frmParent IsNot Nothing Then c_frmParent.Dispose()
     End Sub
 
     ''' <summary>FrmParent にメニューを置き、そのボタンで開いた一覧画面を返す</summary>
