@@ -12,6 +12,9 @@ Public Class FS0020
         Try
             ' 例: AddMenuButton("画面名", Sub() ClientDefines.c_frmParent.SetForm(New FSxxxx, New FrmParent.ClsFormSetting(True)))
             AddMenuButton("服薬時点（入居者一覧）", Sub() ClientDefines.c_frmParent.SetForm(New FS1100, New FrmParent.ClsFormSetting(True)))
+            AddMenuButton("利用者台帳", Sub() ClientDefines.c_frmParent.SetForm(New FS9010, New FrmParent.ClsFormSetting(True)))
+            AddMenuButton("バイタル測定項目", Sub() ClientDefines.c_frmParent.SetForm(New FS9040, New FrmParent.ClsFormSetting(True)))
+            AddMenuButton("関連薬局", Sub() ClientDefines.c_frmParent.SetForm(New FS9050, New FrmParent.ClsFormSetting(True)))
         Catch ex As Exception
             ClientModules.OutputException(Me, ex)
         End Try

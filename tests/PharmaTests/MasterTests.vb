@@ -1,0 +1,138 @@
+Imports Xunit
+Imports PharmaAppS
+Imports PharmaLibClient
+Imports PharmaLibClient.ClientDefines
+Imports PharmaLibGlobal
+
+''' <summary>002 マスタ：メニューから一覧(FS9010/FS9040/FS9050)を開き、ダイアログ(DS9011/DS9041/DS9051)でスタンドインに保存する</summary>
+Public Class MasterTests
+    Implements IClassFixture(Of StandInServer), IDisposable
+
+    Public Sub New(srv As StandInServer)
+        c_strApiBaseUrl = srv.BaseUrl
+        Assert.True(ClientModules.Login("0001", "demo1234", "demo", GlobalDefines.EnmAppType.mtAuApp))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If c_frmParent IsNot Nothing Then c_frmParent.Dispose()
+    End Sub
+
+    ''' <summary>FrmParent にメニューを置き、そのボタンで開いた一覧画面を返す</summary>
+    Private Shared Function OpenFromMenu(Of T As Form)(strMenu As String) As T
+        c_frmParent = New FrmParent(New Form)
+        c_frmParent.Show()
+        Dim frmMenu As New FS0020
+        c_frmParent.SetForm(frmMenu, New FrmParent.ClsFormSetting(True))
+        Application.DoEvents()
+        frmMenu.flpMenu.Controls.OfType(Of Button)().Single(Function(b) b.Text = strMenu).PerformClick()
+        Return CType(c_frmParent.GetActiveForm(), T)
+    End Function
+
+    ''' <summary>ダイアログの非同期処理が終わるまでメッセージを回す</summary>
+    Private Shared Sub WaitUntil(fncDone As Func(Of Boolean))
+        Dim dteLimit = Date.Now.AddSeconds(10)
+        Do Until fncDone() OrElse Date.Now > dteLimit
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>btn で開いたダイアログに actDialog を行い、続くメッセージには enmAnswers（既定は Yes（確認）、OK）の順に答える。開いたダイアログの本文を返す</summary>
+    Private Shared Function OpenDialog(Of T As Form)(btn As Button, actDialog As Action(Of T), ParamArray enmAnswers As DialogResult()) As List(Of String)
+        ' タイマーの Tick の中では次のタイマーが動かないので、操作はダイアログのメッセージループで行う
+        Dim lstActions As New List(Of Action(Of Form)) From {Sub(f) f.BeginInvoke(New MethodInvoker(Sub() actDialog(CType(f, T))))}
+        For Each enmAnswer In If(enmAnswers.Length = 0, {DialogResult.Yes, DialogResult.OK}, enmAnswers)
+            lstActions.Add(Sub(f) DialogAnswerer.PressButton(f, enmAnswer))
+        Next
+        Using ans As New DialogAnswerer(lstActions.ToArray())
+            btn.PerformClick()
+            Return ans.Texts
+        End Using
+    End Function
+
+    ''' <summary>保存を押し、ダイアログが閉じるまで待つ</summary>
+    Private Shared Sub SaveAndWait(dlg As Form)
+        CType(dlg.Controls.Find("btnSave", True)(0), Button).PerformClick()
+        WaitUntil(Function() Not dlg.Visible)
+        If dlg.Visible Then dlg.Close()
+    End Sub
+
+    Private Shared Function Rows(Of T)(dgv As DataGridView) As List(Of T)
+        Return dgv.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CType(r.DataBoundItem, T)).ToList()
+    End Function
+
+    <Fact>
+    Public Sub FS9010_NewResidentGetsNextCode_EditKeepsRoom_EmptyNameSavesNothing()
+        Dim frm = OpenFromMenu(Of FS9010)("利用者台帳")
+        Dim Residents = Function() Rows(Of StuRiyousyaDaichoInfoData)(frm.dgvIchiran)
+        Dim strNext = (Residents().Max(Function(r) CInt(r.RiyouCD)) + 1).ToString("0000")
+
+        OpenDialog(Of DS9011)(frm.btnNew, Sub(d)
+                                              WaitUntil(Function() d.tbxCode.Text <> "")
+                                              d.gccTbxFamilyName.Text = "試験" : d.gccTbxFirstName.Text = "太郎"
+                                              d.gccTbxFamilyKana.Text = "シケン" : d.gccTbxFirstKana.Text = "タロウ"
+                                              SaveAndWait(d)
+                                          End Sub)
+        Dim nRow = Residents().FindIndex(Function(r) r.RiyouCD = strNext)
+        Assert.Equal("試験", Residents()(nRow).RiyouMyj)
+
+        frm.dgvIchiran.CurrentCell = frm.dgvIchiran.Rows(nRow).Cells(0)
+        OpenDialog(Of DS9011)(frm.btnEdit, Sub(d)
+                                               WaitUntil(Function() d.tbxCode.Text <> "")
+                                               d.cmbRoom.SelectedValue = "105"
+                                               SaveAndWait(d)
+                                           End Sub)
+        Assert.Equal("105", Residents()(nRow).RoomCD)
+
+        ' 氏名が空：メッセージが出て、保存しない
+        Dim nCount = Residents().Count
+        Dim lstTexts = OpenDialog(Of DS9011)(frm.btnNew, Sub(d)
+                                                             WaitUntil(Function() d.tbxCode.Text <> "")
+                                                             d.btnSave.PerformClick() : d.Close()
+                                                         End Sub)
+        Assert.Contains("氏名（姓）", lstTexts(1))
+        Assert.Equal(nCount, Residents().Count)
+    End Sub
+
+    <Fact>
+    Public Sub FS9040_MaxBelowMinIsRefused_ValidChangeIsSaved()
+        Dim frm = OpenFromMenu(Of FS9040)("バイタル測定項目")
+        Dim Items = Function() Rows(Of StuVitaiJiyuKmk)(frm.dgvIchiran)
+        Dim nRow = Items().FindIndex(Function(v) v.Key = "T01")   ' 体温 34～42
+        frm.dgvIchiran.CurrentCell = frm.dgvIchiran.Rows(nRow).Cells(0)
+
+        Dim lstTexts = OpenDialog(Of DS9041)(frm.btnEdit, Sub(d)
+                                                              d.gccNumMaxVal.Value = 30D
+                                                              d.btnSave.PerformClick()
+                                                              d.gccNumMaxVal.Value = 43D
+                                                              SaveAndWait(d)
+                                                          End Sub, DialogResult.OK, DialogResult.Yes, DialogResult.OK)
+        Assert.StartsWith("最大値は最小値より大きい", lstTexts(1))
+        Assert.Equal(43.0F, Items()(nRow).MaxVal)
+    End Sub
+
+    <Fact>
+    Public Sub FS9050_PharmacyFoundByPartOfName_LinksTwoResidents_IsListed()
+        Dim frm = OpenFromMenu(Of FS9050)("関連薬局")
+        OpenDialog(Of DS9051)(frm.btnNew, Sub(d)
+                                              d.gccTbxSrcIryouKName.Focus()   ' 薬局名は LostFocus で検索条件になる
+                                              d.gccTbxSrcIryouKName.Text = "ひかり"
+                                              d.btnSearch.Focus()
+                                              d.btnSearch.PerformClick()
+                                              WaitUntil(Function() d.lstYakkyoku.Items.Count > 0)
+                                              d.lstYakkyoku.SelectedIndex = 0
+                                              d.btnSentaku.PerformClick()
+                                              d.TabControl1.SelectedIndex = 1   ' 利用者のタブ
+                                              For i = 0 To 1
+                                                  CType(d.dgvAllRiyousya.Rows(i).DataBoundItem, DataRowView).Row("Checked") = True
+                                              Next
+                                              d.btnAddSel.PerformClick()
+                                              SaveAndWait(d)
+                                          End Sub)
+        Dim stuYakkyoku = Rows(Of StuYakkyokuInfData)(frm.dgvIchiran).Single(Function(y) y.IryouKNm.Contains("ひかり"))
+        Dim lstLinked = ClsWebApiOfT(Of StuRiyousyaIchiranData).GetLstData(ClientModules.CreateApiUrl(
+            "AC9050/GetYakkyokuRiyousyaIchiran?Tdate={0}&SCode={1}&ICode={2}", Date.Now.ToString("yyyyMMdd"), c_strKikanCode, stuYakkyoku.IryouKCD))
+        Assert.Equal(2, lstLinked.Count)
+    End Sub
+
+End Class
