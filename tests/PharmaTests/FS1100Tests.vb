@@ -91,17 +91,28 @@ Public Class FS1100Tests
         Dim frm = OpenFS1100(New Date(2026, 12, 14))
         Grid(frm).CurrentCell = Grid(frm).Rows(1).Cells(2)
         frm.btnFukuyakuInput.PerformClick()
-        Dim frmInput = c_frmParent.GetActiveForm()
+        Dim frmInput = WaitLoaded(c_frmParent.GetActiveForm())
         Assert.Equal("FS1200", frmInput.Name)
         Assert.Equal({"0002", "20261214"}, {Field(frmInput, "m_strRiyousyaCD"), Field(frmInput, "m_strTaisyoDate")})
         c_frmParent.BackToPrevious()
 
         frm.btnContactIchiran.PerformClick()
-        Dim frmContact = c_frmParent.GetActiveForm()
+        Dim frmContact = WaitLoaded(c_frmParent.GetActiveForm())
         Assert.Equal("FS1400", frmContact.Name)
         Assert.Equal({"0002", "20261214"}, {Field(frmContact, "m_strRiyousyaCD"), Field(frmContact, "m_strTaisyoDate")})
         Assert.Empty(m_dlg.Texts)
     End Sub
+
+    ''' <summary>開いた画面の読込（Loaded、非同期の続きを含む）を待つ（後のテストに読込の続きが残らないように）</summary>
+    Private Shared Function WaitLoaded(frm As Form) As Form
+        Dim bLoaded As Boolean
+        frm.GetType().GetEvent("Loaded").AddEventHandler(frm, New EventHandler(Sub(s, e) bLoaded = True))
+        Dim sw = Stopwatch.StartNew()
+        While Not bLoaded AndAlso sw.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+        End While
+        Return frm
+    End Function
 
     Private Shared Function Field(frm As Form, strName As String) As String
         Return CStr(frm.GetType().GetField(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm))

@@ -26,8 +26,15 @@ Public Class FS1200Tests
         Assert.True(ClientModules.Login("0001", "demo1234", "demo", GlobalDefines.EnmAppType.mtAuApp))
         c_frmParent = New FrmParent(New Form)
         c_frmParent.Show()
-        c_frmParent.SetForm(New FS1200("0001", strTaisyoDate), New FrmParent.ClsFormSetting(True))
-        Application.DoEvents()
+        Dim frm As New FS1200("0001", strTaisyoDate)
+        Dim bLoaded As Boolean
+        AddHandler frm.Loaded, Sub() bLoaded = True
+        c_frmParent.SetForm(frm, New FrmParent.ClsFormSetting(True))
+        ' 読込（対象者情報の非同期の続きを含む）を待つ
+        Dim sw = Stopwatch.StartNew()
+        While Not bLoaded AndAlso sw.ElapsedMilliseconds < 10000
+            Application.DoEvents()
+        End While
         Return Assert.IsType(Of FS1200)(c_frmParent.GetActiveForm())
     End Function
 
