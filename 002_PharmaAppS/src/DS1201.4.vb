@@ -672,7 +672,9 @@ Partial Public Class DS1201
             ' The code is taken from the selection before the reload.
             GetSelectSyohoCD()
 
+            m_bSyokika = True
             ReLoadDgvDatas(True)
+            m_bSyokika = False
 
         Catch ex As Exception
             AddExceptionInfo(ex)

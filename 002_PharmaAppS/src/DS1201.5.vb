@@ -121,6 +121,21 @@ Partial Public Class DS1201
         End Try
     End Sub
 
+    Private Sub GtbNissu_ValueChanged(sender As Object, e As EventArgs) Handles GtbNissu.ValueChanged
+        '日数の入力欄から動かしたとき（同じ日数）は何もしない
+        If m_bSyokika OrElse GtbNissu.Value < 1 OrElse GtbNissu.Value = gccNumNissu.Value.GetValueOrDefault() Then Exit Sub
+        Try
+            gccNumNissu.Value = GtbNissu.Value
+            SetFukuEdFromNissu(GtbNissu.Value)
+            SetYukoEndDate()
+            m_bSyohoInfoChange = True
+        Catch ex As Exception
+            AddExceptionInfo(ex)
+            OutputException(Me, ex)
+            Me.Close()
+        End Try
+    End Sub
+
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         Try
             If CheckPostData() = False Then Exit Sub

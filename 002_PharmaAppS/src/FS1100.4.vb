@@ -78,6 +78,33 @@ Partial Public Class FS1100
     End Sub
 
     ''' <summary>
+    ''' 参照ボタン：その行の対応メモ・連絡事項を吹き出しで表示する（内容のないボタンは無効）
+    ''' </summary>
+    Private Sub dgvIchiran_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvIchiran.CellContentClick
+        Try
+            If e.RowIndex < 0 Then Exit Sub
+            Dim obj = TryCast(dgvIchiran.Rows(e.RowIndex).DataBoundItem, ClsRiyousyaFukuyaku)
+            If obj Is Nothing Then Exit Sub
+
+            Dim strText As String
+            Select Case e.ColumnIndex
+                Case dgc対応メモ.Index : strText = obj.Comment
+                Case dgc連絡事項StoY.Index : strText = obj.RenrakuStoY
+                Case dgc連絡事項YtoS.Index : strText = obj.RenrakuYtoS
+                Case Else : Exit Sub
+            End Select
+            If String.IsNullOrEmpty(strText) Then Exit Sub
+
+            Dim rct As Rectangle = dgvIchiran.GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False)
+            ttpLongPopDelay.Show(strText, dgvIchiran, rct.Left, rct.Bottom, ttpLongPopDelay.AutoPopDelay)
+        Catch ex As Exception
+            AddExceptionInfo(ex)
+            OutputException(Me, ex)
+            c_frmParent.CloseFormForException(Me)
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' 戻る
     ''' </summary>
     Private Sub btnBack_Click(sender As Object, e As EventArgs) Handles btnBack.Click

@@ -260,12 +260,13 @@ Partial Public Class FS1400
     ''' <summary>カレンダーボタン：選択日へ移動する</summary>
     Private Async Sub btnCalender_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalender.Click
         Try
-            Dim dlg As New DlgCalendar(uscDateChanger1.CurrentDate)
-            c_frmParent.SetDialog(Me, dlg)
-            If dlg.DialogResult = DialogResult.OK Then
-                uscDateChanger1.CurrentDate = dlg.SelectedDate
-                Await ChangeTaisyoDateAsync(uscDateChanger1.CurrentDate)
-            End If
+            Dim bOk As Boolean
+            Using dlg As New DlgCalendar(uscDateChanger1.CurrentDate)
+                c_frmParent.SetDialog(Me, dlg)
+                bOk = (dlg.DialogResult = DialogResult.OK)
+                If bOk Then uscDateChanger1.CurrentDate = dlg.SelectedDate
+            End Using
+            If bOk Then Await ChangeTaisyoDateAsync(uscDateChanger1.CurrentDate)
         Catch ex As Exception
             AddExceptionInfo(ex)
             OutputException(Me, ex)
@@ -434,7 +435,9 @@ Partial Public Class FS1400
                 Case 2 : rpt = New RS1400(dgvIchiranTokki, FilterAndSortTokki())
                 Case Else : rpt = New RS1400(dgvIchiranContact, FilterAndSortContact())
             End Select
-            c_frmParent.SetDialog(Me, New DlgReport(rpt))
+            Using dlg As New DlgReport(rpt)
+                c_frmParent.SetDialog(Me, dlg)
+            End Using
         Catch ex As Exception
             AddExceptionInfo(ex)
             OutputException(Me, ex)

@@ -34,12 +34,13 @@ Public Class FS9040
                 Exit Sub
             End If
             Dim stuKmk As StuVitaiJiyuKmk = CType(dgvIchiran.CurrentRow.DataBoundItem, StuVitaiJiyuKmk)
-            Dim dlg As New DS9041(If(stuKmk.Etc = "2", DS9041.EnmKmkMode.Jiyu, DS9041.EnmKmkMode.Normal),
+            Using dlg As New DS9041(If(stuKmk.Etc = "2", DS9041.EnmKmkMode.Jiyu, DS9041.EnmKmkMode.Normal),
                                   CStr(stuKmk.No), stuKmk.Key, stuKmk.Name, stuKmk.Unit, stuKmk.Syosuten,
                                   stuKmk.MinVal, stuKmk.MaxVal, stuKmk.NormalMinVal, stuKmk.NormalMaxVal,
                                   stuKmk.RequiredFlg, stuKmk.Biko)
-            c_frmParent.SetDialog(Me, dlg)
-            If dlg.IsSaved Then LoadIchiran()
+                c_frmParent.SetDialog(Me, dlg)
+                If dlg.IsSaved Then LoadIchiran()
+            End Using
         Catch ex As Exception
             OutputException(Me, ex)
         End Try

@@ -23,8 +23,10 @@ Public Class FS9050
     ''' ダイアログを開き、保存されたら一覧を読み直す
     ''' </summary>
     Private Sub ShowDialogAndReload(ByVal dlg As DS9051)
-        c_frmParent.SetDialog(Me, dlg)
-        If dlg.IsSaved Then LoadIchiran()
+        Using dlg
+            c_frmParent.SetDialog(Me, dlg)
+            If dlg.IsSaved Then LoadIchiran()
+        End Using
     End Sub
 
     Private Sub FS9050_Load(sender As Object, e As EventArgs) Handles MyBase.Load

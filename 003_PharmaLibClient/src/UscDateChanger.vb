@@ -16,10 +16,10 @@ Public Class UscDateChanger
         Year
 
         ''' <summary>既定：年月日モードと同じ</summary>
-        [Default]
+        [Default] = YearMonthDay
 
         ''' <summary>和暦の年月日：年月日モードと同じ元号付き表示</summary>
-        Wareki
+        Wareki = YearMonthDay
     End Enum
 
 #Region "Public Event"
@@ -70,7 +70,7 @@ Public Class UscDateChanger
             gccDteDisp.Fields.Clear()
 
             Select Case Value
-                Case EnmFormatMode.YearMonthDay, EnmFormatMode.Default, EnmFormatMode.Wareki
+                Case EnmFormatMode.YearMonthDay
                     gccDteDisp.DisplayFields.AddRange("ggg ee年MM月dd日") '元号付き"ggg ee年MM月dd日"
                     gccDteDisp.Fields.AddRange("ggg ee年MM月dd日")
                 Case EnmFormatMode.YearMonth
@@ -115,7 +115,7 @@ Public Class UscDateChanger
         Dim dteCommitDate As Date = Me.CurrentDate
 
         Select Case m_enmFormatMode
-            Case EnmFormatMode.YearMonthDay, EnmFormatMode.Default, EnmFormatMode.Wareki
+            Case EnmFormatMode.YearMonthDay
                 Me.CurrentDate = Me.CurrentDate.AddDays(-1)
             Case EnmFormatMode.YearMonth
                 ' AddMonths keeps the day within the month, e.g. March 31 minus one month gives
@@ -140,7 +140,7 @@ Public Class UscDateChanger
         Dim dteCommitDate As Date = Me.CurrentDate
 
         Select Case m_enmFormatMode
-            Case EnmFormatMode.YearMonthDay, EnmFormatMode.Default, EnmFormatMode.Wareki
+            Case EnmFormatMode.YearMonthDay
                 Me.CurrentDate = Me.CurrentDate.AddDays(1)
             Case EnmFormatMode.YearMonth
                 Me.CurrentDate = Me.CurrentDate.AddMonths(1)

@@ -167,6 +167,10 @@ Public Class DS1201Tests
                 RaiseOn(dlg.gccNumNissu, "OnLostFocus")
                 Assert.Equal(Of Date?)(New Date(2026, 12, 10), dlg.GdtFukuEd.Value)
                 Assert.Equal(10, dlg.GtbNissu.Value)
+                ' スライダーを動かすと日数と終了日が変わる
+                dlg.GtbNissu.Value = 7
+                Assert.Equal(Of Decimal?)(7D, dlg.gccNumNissu.Value)
+                Assert.Equal(Of Date?)(New Date(2026, 12, 7), dlg.GdtFukuEd.Value)
                 ' 終了日を動かすと日数が変わる（30日を超えるとスライダーの最大も広がる）
                 dlg.GdtFukuEd.Value = New Date(2026, 12, 31)
                 Assert.Equal(Of Decimal?)(31D, dlg.gccNumNissu.Value)

@@ -87,6 +87,20 @@ Public Class FS1100Tests
     End Sub
 
     <Fact>
+    Public Sub ViewButton_ShowsTheRowsMemoInItsBalloon()
+        Dim frm = OpenFS1100(New Date(2026, 12, 15))
+        Dim nCol = Grid(frm).Columns("dgc対応メモ").Index
+        GetType(DataGridView).GetMethod("OnCellContentClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid(frm), {New DataGridViewCellEventArgs(nCol, 0)})
+        Application.DoEvents()
+        ' Mono の ToolTip は表示中の吹き出しを内部のウィンドウに持つ
+        Dim wnd = CType(GetType(ToolTip).GetField("tooltip_window", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm.ttpLongPopDelay), Control)
+        Assert.True(wnd.Visible)
+        Assert.Equal(CType(Grid(frm).Rows(0).DataBoundItem, ClsRiyousyaFukuyaku).Comment, wnd.Text)
+        Assert.NotEqual("", wnd.Text)
+        Assert.Empty(m_dlg.Texts)
+    End Sub
+
+    <Fact>
     Public Sub InputAndContactList_OpenTheSelectedResidentsScreens()
         Dim frm = OpenFS1100(New Date(2026, 12, 14))
         Grid(frm).CurrentCell = Grid(frm).Rows(1).Cells(2)
@@ -111,6 +125,7 @@ Public Class FS1100Tests
         While Not bLoaded AndAlso sw.ElapsedMilliseconds < 10000
             Application.DoEvents()
         End While
+        Assert.True(bLoaded)
         Return frm
     End Function
 

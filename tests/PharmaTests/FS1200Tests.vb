@@ -35,6 +35,7 @@ Public Class FS1200Tests
         While Not bLoaded AndAlso sw.ElapsedMilliseconds < 10000
             Application.DoEvents()
         End While
+        Assert.True(bLoaded)
         Return Assert.IsType(Of FS1200)(c_frmParent.GetActiveForm())
     End Function
 

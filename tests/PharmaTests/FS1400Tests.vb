@@ -11,12 +11,16 @@ Imports Xunit
 ''' 対象は入居者 0001 の 2026年12月（対象日 12/15）。
 ''' </summary>
 Public Class FS1400Tests
-    Implements IClassFixture(Of StandInServer)
+    Implements IClassFixture(Of StandInServer), IDisposable
 
     Private ReadOnly m_srv As StandInServer
 
     Public Sub New(srv As StandInServer)
         m_srv = srv
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If c_frmParent IsNot Nothing Then c_frmParent.Dispose()
     End Sub
 
     <Fact>

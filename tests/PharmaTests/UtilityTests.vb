@@ -29,7 +29,6 @@ Public Class UtilityTests
     Public Sub GetWarekiFromDate_GivesEraInsideRangeAndEmptyOutside()
         Dim s = ConvertModule.GetWarekiFromDate(New Date(2019, 5, 1))
         Assert.EndsWith("01年05月01日", s)
-        Assert.NotEqual("", s)
         Assert.Equal("", ConvertModule.GetWarekiFromDate(New Date(1800, 1, 1)))
     End Sub
 
