@@ -7,41 +7,6 @@
 Partial Public Class DSetCommon
     Inherits DataSet
 
-    Public Sub New()
-        MyBase.New()
-        Me.BeginInit()
-        Me.DataSetName = "DSetCommon"
-        Me.Tables.Add(New TT_処方箋情報DataTable())
-        Me.Tables.Add(New TT_服薬時点１情報DataTable())
-        Me.Tables.Add(New TT_服薬時点連絡事項DataTable())
-        Me.Tables.Add(New GetvaluesDataDataTable())
-        Me.EndInit()
-    End Sub
-
-    Public ReadOnly Property TT_処方箋情報 As TT_処方箋情報DataTable
-        Get
-            Return CType(Me.Tables("TT_処方箋情報"), TT_処方箋情報DataTable)
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_服薬時点１情報 As TT_服薬時点１情報DataTable
-        Get
-            Return CType(Me.Tables("TT_服薬時点１情報"), TT_服薬時点１情報DataTable)
-        End Get
-    End Property
-
-    Public ReadOnly Property TT_服薬時点連絡事項 As TT_服薬時点連絡事項DataTable
-        Get
-            Return CType(Me.Tables("TT_服薬時点連絡事項"), TT_服薬時点連絡事項DataTable)
-        End Get
-    End Property
-
-    Public ReadOnly Property GetvaluesData As GetvaluesDataDataTable
-        Get
-            Return CType(Me.Tables("GetvaluesData"), GetvaluesDataDataTable)
-        End Get
-    End Property
-
     ''' <summary>処方箋情報（処方ごとの日付、薬局、薬剤師、特記事項）</summary>
     Partial Public Class TT_処方箋情報DataTable
         Inherits TypedTableBase(Of TT_処方箋情報Row)
@@ -63,23 +28,6 @@ Partial Public Class DSetCommon
             Me.Columns.Add("Yakuzaishi", GetType(String))
             Me.Columns.Add("TokkiJiko", GetType(String))
             Me.EndInit()
-        End Sub
-
-        <System.ComponentModel.Browsable(False)>
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Me.Rows.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As TT_処方箋情報Row
-            Get
-                Return CType(Me.Rows(index), TT_処方箋情報Row)
-            End Get
-        End Property
-
-        Public Sub AddTT_処方箋情報Row(ByVal row As TT_処方箋情報Row)
-            Me.Rows.Add(row)
         End Sub
 
         Public Function NewTT_処方箋情報Row() As TT_処方箋情報Row
@@ -107,15 +55,6 @@ Partial Public Class DSetCommon
             MyBase.New(rb)
         End Sub
 
-        Public Property SyohouCD As String
-            Get
-                Return If(Me.IsNull("SyohouCD"), "", CStr(Me("SyohouCD")))
-            End Get
-            Set(ByVal value As String)
-                Me("SyohouCD") = value
-            End Set
-        End Property
-
         Public Property SyohouDate As String
             Get
                 Return If(Me.IsNull("SyohouDate"), "", CStr(Me("SyohouDate")))
@@ -134,48 +73,12 @@ Partial Public Class DSetCommon
             End Set
         End Property
 
-        Public Property SSdate As String
-            Get
-                Return If(Me.IsNull("SSdate"), "", CStr(Me("SSdate")))
-            End Get
-            Set(ByVal value As String)
-                Me("SSdate") = value
-            End Set
-        End Property
-
         Public Property SEdate As String
             Get
                 Return If(Me.IsNull("SEdate"), "", CStr(Me("SEdate")))
             End Get
             Set(ByVal value As String)
                 Me("SEdate") = value
-            End Set
-        End Property
-
-        Public Property SYEdate As String
-            Get
-                Return If(Me.IsNull("SYEdate"), "", CStr(Me("SYEdate")))
-            End Get
-            Set(ByVal value As String)
-                Me("SYEdate") = value
-            End Set
-        End Property
-
-        Public Property YakkyokuZansu As String
-            Get
-                Return If(Me.IsNull("YakkyokuZansu"), "", CStr(Me("YakkyokuZansu")))
-            End Get
-            Set(ByVal value As String)
-                Me("YakkyokuZansu") = value
-            End Set
-        End Property
-
-        Public Property IryouKCD As String
-            Get
-                Return If(Me.IsNull("IryouKCD"), "", CStr(Me("IryouKCD")))
-            End Get
-            Set(ByVal value As String)
-                Me("IryouKCD") = value
             End Set
         End Property
 
@@ -252,14 +155,6 @@ Partial Public Class DSetCommon
                 Return CType(Me.Rows(index), TT_服薬時点１情報Row)
             End Get
         End Property
-
-        Public Sub AddTT_服薬時点１情報Row(ByVal row As TT_服薬時点１情報Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Public Function NewTT_服薬時点１情報Row() As TT_服薬時点１情報Row
-            Return CType(Me.NewRow(), TT_服薬時点１情報Row)
-        End Function
 
         Protected Overrides Function CreateInstance() As DataTable
             Return New TT_服薬時点１情報DataTable()
@@ -426,27 +321,6 @@ Partial Public Class DSetCommon
             Me.EndInit()
         End Sub
 
-        <System.ComponentModel.Browsable(False)>
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Me.Rows.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As TT_服薬時点連絡事項Row
-            Get
-                Return CType(Me.Rows(index), TT_服薬時点連絡事項Row)
-            End Get
-        End Property
-
-        Public Sub AddTT_服薬時点連絡事項Row(ByVal row As TT_服薬時点連絡事項Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Public Function NewTT_服薬時点連絡事項Row() As TT_服薬時点連絡事項Row
-            Return CType(Me.NewRow(), TT_服薬時点連絡事項Row)
-        End Function
-
         Protected Overrides Function CreateInstance() As DataTable
             Return New TT_服薬時点連絡事項DataTable()
         End Function
@@ -598,27 +472,6 @@ Partial Public Class DSetCommon
             Me.EndInit()
         End Sub
 
-        <System.ComponentModel.Browsable(False)>
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Me.Rows.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As GetvaluesDataRow
-            Get
-                Return CType(Me.Rows(index), GetvaluesDataRow)
-            End Get
-        End Property
-
-        Public Sub AddGetvaluesDataRow(ByVal row As GetvaluesDataRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Public Function NewGetvaluesDataRow() As GetvaluesDataRow
-            Return CType(Me.NewRow(), GetvaluesDataRow)
-        End Function
-
         Protected Overrides Function CreateInstance() As DataTable
             Return New GetvaluesDataDataTable()
         End Function
@@ -632,103 +485,13 @@ Partial Public Class DSetCommon
         End Function
     End Class
 
-    ''' <summary>GetvaluesData の行。文字列の列は DBNull のとき ""、数値の列は 0 を返す。</summary>
+    ''' <summary>GetvaluesData の行（列は名前で読む）</summary>
     Partial Public Class GetvaluesDataRow
         Inherits DataRow
 
         Friend Sub New(ByVal rb As DataRowBuilder)
             MyBase.New(rb)
         End Sub
-
-        Public Property No As Integer
-            Get
-                Return If(Me.IsNull("No"), 0, CInt(Me("No")))
-            End Get
-            Set(ByVal value As Integer)
-                Me("No") = value
-            End Set
-        End Property
-
-        Public Property Value1 As String
-            Get
-                Return If(Me.IsNull("Value1"), "", CStr(Me("Value1")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value1") = value
-            End Set
-        End Property
-
-        Public Property Value2 As String
-            Get
-                Return If(Me.IsNull("Value2"), "", CStr(Me("Value2")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value2") = value
-            End Set
-        End Property
-
-        Public Property Value3 As String
-            Get
-                Return If(Me.IsNull("Value3"), "", CStr(Me("Value3")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value3") = value
-            End Set
-        End Property
-
-        Public Property Value4 As String
-            Get
-                Return If(Me.IsNull("Value4"), "", CStr(Me("Value4")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value4") = value
-            End Set
-        End Property
-
-        Public Property Value5 As String
-            Get
-                Return If(Me.IsNull("Value5"), "", CStr(Me("Value5")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value5") = value
-            End Set
-        End Property
-
-        Public Property Value6 As String
-            Get
-                Return If(Me.IsNull("Value6"), "", CStr(Me("Value6")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value6") = value
-            End Set
-        End Property
-
-        Public Property Value7 As String
-            Get
-                Return If(Me.IsNull("Value7"), "", CStr(Me("Value7")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value7") = value
-            End Set
-        End Property
-
-        Public Property Value8 As String
-            Get
-                Return If(Me.IsNull("Value8"), "", CStr(Me("Value8")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value8") = value
-            End Set
-        End Property
-
-        Public Property Value9 As String
-            Get
-                Return If(Me.IsNull("Value9"), "", CStr(Me("Value9")))
-            End Get
-            Set(ByVal value As String)
-                Me("Value9") = value
-            End Set
-        End Property
     End Class
 
 End Class
