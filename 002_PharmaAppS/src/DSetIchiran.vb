@@ -5,27 +5,6 @@
 Partial Public Class DSetIchiran
     Inherits DataSet
 
-    Public Sub New()
-        MyBase.New()
-        Me.BeginInit()
-        Me.DataSetName = "DSetIchiran"
-        Me.Tables.Add(New FS0210_SDataTable())
-        Me.Tables.Add(New DS0201DataTable())
-        Me.EndInit()
-    End Sub
-
-    Public ReadOnly Property FS0210_S As FS0210_SDataTable
-        Get
-            Return CType(Me.Tables("FS0210_S"), FS0210_SDataTable)
-        End Get
-    End Property
-
-    Public ReadOnly Property DS0201 As DS0201DataTable
-        Get
-            Return CType(Me.Tables("DS0201"), DS0201DataTable)
-        End Get
-    End Property
-
     ''' <summary>処方一覧（No: 表示番号、RowNo: 処方箋情報の No）</summary>
     Partial Public Class FS0210_SDataTable
         Inherits TypedTableBase(Of FS0210_SRow)
@@ -49,20 +28,6 @@ Partial Public Class DSetIchiran
                 Return Me.Rows.Count
             End Get
         End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As FS0210_SRow
-            Get
-                Return CType(Me.Rows(index), FS0210_SRow)
-            End Get
-        End Property
-
-        Public Sub AddFS0210_SRow(ByVal row As FS0210_SRow)
-            Me.Rows.Add(row)
-        End Sub
-
-        Public Function NewFS0210_SRow() As FS0210_SRow
-            Return CType(Me.NewRow(), FS0210_SRow)
-        End Function
 
         Protected Overrides Function CreateInstance() As DataTable
             Return New FS0210_SDataTable()
@@ -138,53 +103,6 @@ Partial Public Class DSetIchiran
                 Me("処方コード") = value
             End Set
         End Property
-    End Class
-
-    ''' <summary>処方入力行</summary>
-    Partial Public Class DS0201DataTable
-        Inherits TypedTableBase(Of DS0201Row)
-
-        Public Sub New()
-            MyBase.New()
-            Me.TableName = "DS0201"
-            Me.BeginInit()
-            Me.Columns.Add("処方日", GetType(String))
-            Me.Columns.Add("処方開始日", GetType(String))
-            Me.EndInit()
-        End Sub
-
-        <System.ComponentModel.Browsable(False)>
-        Public ReadOnly Property Count As Integer
-            Get
-                Return Me.Rows.Count
-            End Get
-        End Property
-
-        Default Public ReadOnly Property Item(ByVal index As Integer) As DS0201Row
-            Get
-                Return CType(Me.Rows(index), DS0201Row)
-            End Get
-        End Property
-
-        Public Sub AddDS0201Row(ByVal row As DS0201Row)
-            Me.Rows.Add(row)
-        End Sub
-
-        Public Function NewDS0201Row() As DS0201Row
-            Return CType(Me.NewRow(), DS0201Row)
-        End Function
-
-        Protected Overrides Function CreateInstance() As DataTable
-            Return New DS0201DataTable()
-        End Function
-
-        Protected Overrides Function NewRowFromBuilder(ByVal builder As DataRowBuilder) As DataRow
-            Return New DS0201Row(builder)
-        End Function
-
-        Protected Overrides Function GetRowType() As Type
-            Return GetType(DS0201Row)
-        End Function
     End Class
 
     ''' <summary>DS0201 の行。文字列の列は DBNull のとき "" を返す。</summary>
