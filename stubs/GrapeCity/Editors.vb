@@ -989,12 +989,6 @@ Namespace GrapeCity.Win.Editors
             If container IsNot Nothing Then container.Add(Me)
         End Sub
 
-        Public Function GetShortcuts(ctl As Control) As ShortcutCollection
-            Dim sc As ShortcutCollection = Nothing
-            m_dic.TryGetValue(ctl, sc)
-            Return sc
-        End Function
-
         Public Sub SetShortcuts(ctl As Control, sc As ShortcutCollection)
             If Not m_dic.ContainsKey(ctl) Then AddHandler ctl.KeyDown, AddressOf Control_KeyDown
             m_dic(ctl) = sc
@@ -1156,12 +1150,6 @@ Namespace GrapeCity.Win.Editors
             If bUse Then m_setUseDefItems.Add(ctl) Else m_setUseDefItems.Remove(ctl)
         End Sub
 
-        ''' <summary>対象を今すぐ検証する。失敗なら False</summary>
-        Public Function Validate(ctl As Control) As Boolean
-            Dim e As New CancelEventArgs
-            Return Not Check(ctl, e)
-        End Function
-
         Private Sub Control_Validating(sender As Object, e As CancelEventArgs)
             Check(CType(sender, Control), e)
         End Sub
@@ -1240,14 +1228,6 @@ Namespace GrapeCity.Win.Editors
                 If Not TypeOf ctl Is GcNumber Then Return False
                 Dim v = CType(ctl, GcNumber).Value
                 Return v.HasValue AndAlso (v.Value < MinValue OrElse v.Value > MaxValue)
-            End Function
-        End Class
-
-        ''' <summary>値が空</summary>
-        Public Class RequiredValue
-            Inherits ValidateItemBase
-            Friend Overrides Function IsInvalid(ctl As Control) As Boolean
-                Return TypeOf ctl Is GcNumber AndAlso Not CType(ctl, GcNumber).Value.HasValue
             End Function
         End Class
     End Class
