@@ -42,23 +42,6 @@ Public Class UscKanaFilter
 
 #End Region
 
-#Region "Public Property"
-
-    ''' <summary>選択中のカナ行</summary>
-    <System.ComponentModel.Browsable(False)>
-    <System.ComponentModel.DesignerSerializationVisibility(System.ComponentModel.DesignerSerializationVisibility.Hidden)>
-    Public Property SelectedKana As EnmKana
-        Get
-            Return m_enmKana
-        End Get
-        Set
-            ' The button's CheckedChanged stores the value and raises KanaChanged.
-            m_rdoArrKana(Value).Checked = True
-        End Set
-    End Property
-
-#End Region
-
 #Region "Public Method"
 
     ''' <summary>コンストラクタ：カナ行ボタンを横一列に並べる</summary>
