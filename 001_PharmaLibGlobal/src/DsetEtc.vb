@@ -10,21 +10,6 @@ Option Explicit On
 Partial Public Class DsetEtc
     Inherits Global.System.Data.DataSet
 
-    Private m_tblETC2 As ETC2DataTable
-
-    Public Sub New()
-        MyBase.New()
-        Me.DataSetName = "DsetEtc"
-        m_tblETC2 = New ETC2DataTable()
-        MyBase.Tables.Add(m_tblETC2)
-    End Sub
-
-    Public ReadOnly Property ETC2() As ETC2DataTable
-        Get
-            Return m_tblETC2
-        End Get
-    End Property
-
     ''' <summary>
     ''' コード・名称・予備2項目（すべて文字列）
     ''' </summary>
@@ -41,11 +26,6 @@ Partial Public Class DsetEtc
             MyBase.New()
             Me.TableName = "ETC2"
             Me.InitClass()
-        End Sub
-
-        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-            Me.InitVars()
         End Sub
 
         Public ReadOnly Property CodeColumn() As Global.System.Data.DataColumn
