@@ -23,7 +23,9 @@ Namespace GrapeCity.Win.Containers
         Normal
         Buttons
         FlatButtons
-        Flat
+        ' The code sets 3 only on tab controls whose page follows another tab (FS1400's pager and
+        ' sort), so 3 shows no tab headers.
+        NoTabs
     End Enum
 
     Public Class Line
@@ -224,7 +226,13 @@ Namespace GrapeCity.Win.Containers
             End Get
             Set(value As TabAppearance)
                 m_enmAppearance = value
-                MyBase.Appearance = If(value = TabAppearance.Flat, Windows.Forms.TabAppearance.Normal, CType(value, Windows.Forms.TabAppearance))
+                If value = TabAppearance.NoTabs Then
+                    MyBase.Appearance = Windows.Forms.TabAppearance.FlatButtons
+                    SizeMode = TabSizeMode.Fixed
+                    ItemSize = New Size(0, 1)
+                Else
+                    MyBase.Appearance = CType(value, Windows.Forms.TabAppearance)
+                End If
             End Set
         End Property
 
@@ -242,7 +250,7 @@ Namespace GrapeCity.Win.Containers
 #Region "GcRadioGroupBox"
     ''' <summary>ラジオボタン 1 つ分（グループボックスの中に RadioButton として置かれる）</summary>
     Public Class RadioButtonItem
-        Friend ReadOnly m_rdo As New RadioButton With {.AutoSize = True}
+        Friend ReadOnly m_rdo As New RadioButton With {.Size = New Size(58, 20)}
 
         Public Property Name As String
             Get
@@ -377,11 +385,8 @@ Namespace GrapeCity.Win.Containers
         End Property
 
         Friend Sub AttachItem(item As RadioButtonItem)
-            ' 位置の指定が無ければ LayoutSettings.Orientation に沿って並べる
-            If item.m_rdo.Location = Point.Empty Then
-                Dim n = m_objItems.IndexOf(item)
-                item.m_rdo.Location = If(LayoutSettings.Orientation = Orientation.Vertical, New Point(8, 18 + n * 22), New Point(8 + n * 80, 18))
-            End If
+            ' 項目の位置は枠の内側（見出しの下）から測る
+            item.m_rdo.Location = New Point(DisplayRectangle.X + item.m_rdo.Left, DisplayRectangle.Y + item.m_rdo.Top)
             AddHandler item.m_rdo.Click, AddressOf Item_Click
             Controls.Add(item.m_rdo)
         End Sub
