@@ -12,10 +12,7 @@ Public Class DS1201Tests
     Private Const m_strCstTaisyo As String = "20261215"
 
     Public Sub New(srv As StandInServer)
-        c_strApiBaseUrl = srv.BaseUrl
-        Assert.True(ClientModules.Login("0001", "demo1234", "demo", GlobalDefines.EnmAppType.mtAuApp))
-        c_frmParent = New FrmParent(New Form)
-        c_frmParent.Show()
+        LogInAndShowParent(srv)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -22,10 +22,7 @@ Public Class FS1100Tests
 
     ''' <summary>ログインしてメニューのボタンで FS1100 を開き、前日から次の日の矢印で dteTaisyo の一覧にする</summary>
     Private Function OpenFS1100(dteTaisyo As Date) As FS1100
-        c_strApiBaseUrl = m_srv.BaseUrl
-        Assert.True(ClientModules.Login("0001", "demo1234", "demo", GlobalDefines.EnmAppType.mtAuApp))
-        c_frmParent = New FrmParent(New Form)
-        c_frmParent.Show()
+        LogInAndShowParent(m_srv)
         c_frmParent.SetForm(New FS0020, New FrmParent.ClsFormSetting(False))
         Find(Of Button)(c_frmParent.GetActiveForm(), "btn1").PerformClick()
         Dim frm = Assert.IsType(Of FS1100)(c_frmParent.GetActiveForm())
@@ -36,9 +33,6 @@ Public Class FS1100Tests
         Return frm
     End Function
 
-    Private Shared Function Find(Of T As Control)(ctl As Control, strName As String) As T
-        Return CType(ctl.Controls.Find(strName, True).Single(), T)
-    End Function
 
     Private Shared Function Grid(frm As FS1100) As DataGridView
         Return Find(Of DataGridView)(frm, "dgvIchiran")
@@ -116,18 +110,6 @@ Public Class FS1100Tests
         Assert.Equal({"0002", "20261214"}, {Field(frmContact, "m_strRiyousyaCD"), Field(frmContact, "m_strTaisyoDate")})
         Assert.Empty(m_dlg.Texts)
     End Sub
-
-    ''' <summary>開いた画面の読込（Loaded、非同期の続きを含む）を待つ（後のテストに読込の続きが残らないように）</summary>
-    Private Shared Function WaitLoaded(frm As Form) As Form
-        Dim bLoaded As Boolean
-        frm.GetType().GetEvent("Loaded").AddEventHandler(frm, New EventHandler(Sub(s, e) bLoaded = True))
-        Dim sw = Stopwatch.StartNew()
-        While Not bLoaded AndAlso sw.ElapsedMilliseconds < 10000
-            Application.DoEvents()
-        End While
-        Assert.True(bLoaded)
-        Return frm
-    End Function
 
     Private Shared Function Field(frm As Form, strName As String) As String
         Return CStr(frm.GetType().GetField(strName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm))

@@ -22,26 +22,16 @@ Public Class FS1200Tests
 
     ''' <summary>ログインして FS1200 を FrmParent.SetForm で開く（青木 0001）</summary>
     Private Function OpenFS1200(strTaisyoDate As String) As FS1200
-        c_strApiBaseUrl = m_srv.BaseUrl
-        Assert.True(ClientModules.Login("0001", "demo1234", "demo", GlobalDefines.EnmAppType.mtAuApp))
-        c_frmParent = New FrmParent(New Form)
-        c_frmParent.Show()
+        LogInAndShowParent(m_srv)
         Dim frm As New FS1200("0001", strTaisyoDate)
         Dim bLoaded As Boolean
         AddHandler frm.Loaded, Sub() bLoaded = True
         c_frmParent.SetForm(frm, New FrmParent.ClsFormSetting(True))
         ' 読込（対象者情報の非同期の続きを含む）を待つ
-        Dim sw = Stopwatch.StartNew()
-        While Not bLoaded AndAlso sw.ElapsedMilliseconds < 10000
-            Application.DoEvents()
-        End While
-        Assert.True(bLoaded)
+        Assert.True(WaitUntil(Function() bLoaded))
         Return Assert.IsType(Of FS1200)(c_frmParent.GetActiveForm())
     End Function
 
-    Private Shared Function Find(Of T As Control)(ctl As Control, strName As String) As T
-        Return CType(ctl.Controls.Find(strName, True).Single(), T)
-    End Function
 
     Private Shared Sub Raise(ctl As Control, strOnEvent As String)
         ctl.GetType().GetMethod(strOnEvent, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ctl, {EventArgs.Empty})
@@ -70,10 +60,7 @@ Public Class FS1200Tests
         Raise(Find(Of CheckBox)(frm, "chk夕食_後_済"), "OnClick")
         Find(Of TextBox)(frm, "tbxRenrakuJikoStoY").Text = "夕食後に服用"
         Find(Of Button)(frm, "btnSave").PerformClick()
-        Dim dteLimit = Date.Now.AddSeconds(10)
-        Do While m_dlg.Texts.Count < 2 AndAlso Date.Now < dteLimit
-            Application.DoEvents()
-        Loop
+        WaitUntil(Function() m_dlg.Texts.Count >= 2)
         Assert.Equal(2, m_dlg.Texts.Count)   ' 保存の確認と保存した旨
 
         frm = OpenFS1200("20261220")
@@ -126,10 +113,7 @@ Public Class FS1200Tests
         Using New DialogAnswerer(Sub(dlg)
                                      ' 処方日は選んだ処方（20261210001）のもの
                                      Dim gdt = Find(Of GrapeCity.Win.Editors.GcDate)(Assert.IsType(Of DS1201)(dlg), "GdtSyohou")
-                                     Dim dteLimit = Date.Now.AddSeconds(10)
-                                     Do While Not gdt.Value.HasValue AndAlso Date.Now < dteLimit
-                                         Application.DoEvents()
-                                     Loop
+                                     WaitUntil(Function() gdt.Value.HasValue)
                                      dteSyohou = gdt.Value
                                      dlg.Close()
                                  End Sub)

@@ -45,7 +45,7 @@ Public Class FS1400Tests
     <Fact>
     Public Sub PharmacyFilter_KeepsItsRows_AndOffShowsAllAgain()
         ' 入居者 0011 の連絡は薬局 1 軒だけなので、別の薬局からの連絡を 1 件足す（他のテストの 0001 には触れない）
-        LoginToStandIn()
+        LogIn(m_srv)
         ClsWebApi.PostArrData(ClientModules.CreateApiUrl("AC1000/PostFukuyakuContact"), {New ClsInFukuyakuContactData With {
             .strSistuCD = "S0001", .strRiyouCD = "0011", .strSyohouCD = "20261201001", .strNengappi = "20261213", .strKSbtCD = "3",
             .strInpKCD = "1341234561", .strGReJikou = "他薬局からの連絡", .strRegisterOPCD = "0001"}})
@@ -92,31 +92,15 @@ Public Class FS1400Tests
         Assert.Contains("眠気に注意", lstLines(0))
     End Sub
 
-    Private Sub LoginToStandIn()
-        c_strApiBaseUrl = m_srv.BaseUrl
-        Assert.True(ClientModules.Login("0001", "demo1234", "demo", GlobalDefines.EnmAppType.mtAuApp))
-    End Sub
-
     ''' <summary>ログインして親画面を作り、FS1100 と同じ形で FS1400 を開いて読み込みを待つ</summary>
     Private Function OpenFS1400(Optional strRiyousyaCD As String = "0001") As Form
-        LoginToStandIn()
-        c_frmParent = New FrmParent(New Form)
-        c_frmParent.Show()
+        LogInAndShowParent(m_srv)
         Dim frm As New FS1400(strRiyousyaCD, "20261215")
         Dim bLoaded As Boolean = False
         AddHandler frm.Loaded, Sub() bLoaded = True
         c_frmParent.SetForm(frm, New FrmParent.ClsFormSetting(True))
-        Dim dteLimit = Date.Now.AddSeconds(20)
-        While Not bLoaded AndAlso Date.Now < dteLimit
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-        Assert.True(bLoaded)
+        Assert.True(WaitUntil(Function() bLoaded, 20))
         Return frm
-    End Function
-
-    Private Shared Function Find(Of T As Control)(frm As Form, strName As String) As T
-        Return frm.Controls.Find(strName, True).OfType(Of T).Single()
     End Function
 
     Private Shared Function Rows(Of T)(frm As Form, strGrid As String) As List(Of T)

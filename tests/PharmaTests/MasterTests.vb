@@ -8,9 +8,10 @@ Imports PharmaLibGlobal
 Public Class MasterTests
     Implements IClassFixture(Of StandInServer), IDisposable
 
+    Private ReadOnly m_srv As StandInServer
+
     Public Sub New(srv As StandInServer)
-        c_strApiBaseUrl = srv.BaseUrl
-        Assert.True(ClientModules.Login("0001", "demo1234", "demo", GlobalDefines.EnmAppType.mtAuApp))
+        m_srv = srv
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -18,24 +19,14 @@ Public Class MasterTests
     End Sub
 
     ''' <summary>FrmParent にメニューを置き、そのボタンで開いた一覧画面を返す</summary>
-    Private Shared Function OpenFromMenu(Of T As Form)(strMenu As String) As T
-        c_frmParent = New FrmParent(New Form)
-        c_frmParent.Show()
+    Private Function OpenFromMenu(Of T As Form)(strMenu As String) As T
+        LogInAndShowParent(m_srv)
         Dim frmMenu As New FS0020
         c_frmParent.SetForm(frmMenu, New FrmParent.ClsFormSetting(True))
         Application.DoEvents()
         frmMenu.flpMenu.Controls.OfType(Of Button)().Single(Function(b) b.Text = strMenu).PerformClick()
         Return CType(c_frmParent.GetActiveForm(), T)
     End Function
-
-    ''' <summary>ダイアログの非同期処理が終わるまでメッセージを回す</summary>
-    Private Shared Sub WaitUntil(fncDone As Func(Of Boolean))
-        Dim dteLimit = Date.Now.AddSeconds(10)
-        Do Until fncDone() OrElse Date.Now > dteLimit
-            Application.DoEvents()
-            Threading.Thread.Sleep(10)
-        Loop
-    End Sub
 
     ''' <summary>btn で開いたダイアログに actDialog を行い、続くメッセージには enmAnswers（既定は Yes（確認）、OK）の順に答える。開いたダイアログの本文を返す</summary>
     Private Shared Function OpenDialog(Of T As Form)(btn As Button, actDialog As Action(Of T), ParamArray enmAnswers As DialogResult()) As List(Of String)
