@@ -380,9 +380,8 @@ Public Class DS9011
             m_clsArrPostMasterData(0).strGenCD = cmbGender.SelectedValue
             m_clsArrPostMasterData(0).strTaikyo = ConvBooleanToNum(chkTaikyo.Checked)
             If gccDteBirthDay.Value IsNot Nothing Then
-                ' Only slashes are removed from the date's text form. The result is yyyyMMdd only
-                ' when that text is in yyyy/MM/dd form, e.g. 1940/05/03 becomes 19400503.
-                m_clsArrPostMasterData(0).strBirthDate = Replace(gccDteBirthDay.Value, "/", "")
+                ' The date is sent as yyyyMMdd whatever the machine's date order, e.g. 1940/05/03 becomes 19400503.
+                m_clsArrPostMasterData(0).strBirthDate = RemvdateStringSep(gccDteBirthDay.Value)
             End If
             m_clsArrPostMasterData(0).strBloodType = ""
             If arrByte IsNot Nothing Then
