@@ -81,15 +81,21 @@ Namespace GrapeCity.Win.Containers
         End Sub
     End Class
 
-    ''' <summary>列の幅設定（TableLayoutPanel の列スタイルとして働く）</summary>
+    ''' <summary>列の幅設定（TableLayoutPanel の列スタイルとして働く）。設定しない SizeType は Percent</summary>
     Public Class TableColumn
         Inherits ColumnStyle
+        Public Sub New()
+            MyBase.New(SizeType.Percent)
+        End Sub
     End Class
 
-    ''' <summary>行の高さ・背景色の設定</summary>
+    ''' <summary>行の高さ・背景色の設定。設定しない SizeType は Percent、Height は 50</summary>
     Public Class TableRow
         Inherits RowStyle
         Public Property BackColor As Color = Color.Empty
+        Public Sub New()
+            MyBase.New(SizeType.Percent, 50)
+        End Sub
     End Class
 
     ''' <summary>列・行の一覧。追加すると表の列数・行数とスタイルが増える</summary>

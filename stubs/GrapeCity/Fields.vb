@@ -109,7 +109,8 @@ Namespace GrapeCity.Win.Editors.Fields
             Dim lstKind As New List(Of DatePartKind)
             For Each p In parts
                 If p.Item1 = DatePartKind.Literal Then
-                    If p.Item2.Trim() <> "" Then sbRe.Append("\s*" & Regex.Escape(p.Item2.Trim()) & "\s*") Else sbRe.Append("\s*")
+                    ' 区切り（年・月・日など）は打たなくても、/ . - で代えてもよい（S150105、S15.1.5 → 昭和15年01月05日）
+                    If p.Item2.Trim() <> "" Then sbRe.Append("\s*(?:" & Regex.Escape(p.Item2.Trim()) & "|[/.\-])?\s*") Else sbRe.Append("\s*")
                 ElseIf p.Item1 = DatePartKind.Era Then
                     sbRe.Append("(" & String.Join("|", Names) & "|[明大昭平令]|[MTSHRmtshr])\s*") : lstKind.Add(p.Item1)
                 ElseIf p.Item1 = DatePartKind.EraYear Then

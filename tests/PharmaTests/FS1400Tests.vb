@@ -50,8 +50,13 @@ Public Class FS1400Tests
             .strSistuCD = "S0001", .strRiyouCD = "0011", .strSyohouCD = "20261201001", .strNengappi = "20261213", .strKSbtCD = "3",
             .strInpKCD = "1341234561", .strGReJikou = "他薬局からの連絡", .strRegisterOPCD = "0001"}})
         Dim frm = OpenFS1400("0011")
-        Find(Of TabControl)(frm, "gccTabDgv").SelectedIndex = 1
+        Dim tab = Find(Of TabControl)(frm, "gccTabDgv")
+        tab.SelectedIndex = 1
         Assert.Equal(2, Rows(Of StuCollaboContactIchiranItem)(frm, "dgvIchiranCollabo").Count)
+        ' 絞り込みの行は、タブの見える範囲に高さを持って並ぶ（利用者が届く）
+        Dim gbx = Find(Of GroupBox)(frm, "gbxFilterCollabo")
+        Dim rct = tab.SelectedTab.RectangleToClient(gbx.RectangleToScreen(gbx.ClientRectangle))
+        Assert.True(rct.Height > 0 AndAlso rct.Top >= 0 AndAlso rct.Bottom <= tab.SelectedTab.ClientSize.Height, rct.ToString())
 
         Dim cmb = Find(Of ComboBox)(frm, "cmbFilterYakkyokuNameCollabo")
         Invoke(cmb, "OnDropDown")

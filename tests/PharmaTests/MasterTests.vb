@@ -86,6 +86,34 @@ Public Class MasterTests
     End Sub
 
     <Fact>
+    Public Sub DS9011_EraBirthDateTypedWithoutLiterals_IsSavedAsYyyyMMdd_AndReopens()
+        Dim frm = OpenFromMenu(Of FS9010)("利用者台帳")
+        Dim Residents = Function() Rows(Of StuRiyousyaDaichoInfoData)(frm.dgvIchiran)
+        Dim nRow = Residents().FindIndex(Function(r) r.RiyouCD = "0003")   ' 1935/11/20 生まれ
+        frm.dgvIchiran.CurrentCell = frm.dgvIchiran.Rows(nRow).Cells(0)
+
+        ' 利用者と同じく、年号の略字と数字だけを打って欄を離れる
+        OpenDialog(Of DS9011)(frm.btnEdit, Sub(d)
+                                               WaitUntil(Function() d.tbxCode.Text <> "")
+                                               d.gccDteBirthDay.Focus()
+                                               d.gccDteBirthDay.Text = "S150105"
+                                               d.gccTbxBiko.Focus()
+                                               ' 日付として受け付けられなければ欄に留まるので、空に戻して閉じる（保存しない）
+                                               If d.gccDteBirthDay.Focused Then d.gccDteBirthDay.Text = "" : d.Close() Else SaveAndWait(d)
+                                           End Sub)
+        Assert.Equal("19400105", Residents()(nRow).BirthDate)
+
+        Dim dteReopened As Date? = Nothing
+        frm.dgvIchiran.CurrentCell = frm.dgvIchiran.Rows(nRow).Cells(0)
+        OpenDialog(Of DS9011)(frm.btnEdit, Sub(d)
+                                               WaitUntil(Function() d.tbxCode.Text <> "")
+                                               dteReopened = d.gccDteBirthDay.Value
+                                               d.Close()
+                                           End Sub)
+        Assert.Equal(New Date?(New Date(1940, 1, 5)), dteReopened)
+    End Sub
+
+    <Fact>
     Public Sub FS9040_MaxBelowMinIsRefused_ValidChangeIsSaved()
         Dim frm = OpenFromMenu(Of FS9040)("バイタル測定項目")
         Dim Items = Function() Rows(Of StuVitaiJiyuKmk)(frm.dgvIchiran)
