@@ -34,9 +34,10 @@ Public Class FS9040
                 Exit Sub
             End If
             Dim stuKmk As StuVitaiJiyuKmk = CType(dgvIchiran.CurrentRow.DataBoundItem, StuVitaiJiyuKmk)
+            ' Single の値は Decimal を経て渡す（37.4 がそのまま Double になると 37.4000015… で、DS9041 は何も変えなくても変更ありとみなす）
             Using dlg As New DS9041(If(stuKmk.Etc = "2", DS9041.EnmKmkMode.Jiyu, DS9041.EnmKmkMode.Normal),
                                   CStr(stuKmk.No), stuKmk.Key, stuKmk.Name, stuKmk.Unit, stuKmk.Syosuten,
-                                  stuKmk.MinVal, stuKmk.MaxVal, stuKmk.NormalMinVal, stuKmk.NormalMaxVal,
+                                  CDec(stuKmk.MinVal), CDec(stuKmk.MaxVal), CDec(stuKmk.NormalMinVal), CDec(stuKmk.NormalMaxVal),
                                   stuKmk.RequiredFlg, stuKmk.Biko)
                 c_frmParent.SetDialog(Me, dlg)
                 If dlg.IsSaved Then LoadIchiran()

@@ -114,11 +114,13 @@ Public Class MasterTests
     End Sub
 
     <Fact>
-    Public Sub FS9040_MaxBelowMinIsRefused_ValidChangeIsSaved()
+    Public Sub FS9040_UnchangedEditClosesAtOnce_MaxBelowMinIsRefused_ValidChangeIsSaved()
         Dim frm = OpenFromMenu(Of FS9040)("バイタル測定項目")
         Dim Items = Function() Rows(Of StuVitaiJiyuKmk)(frm.dgvIchiran)
         Dim nRow = Items().FindIndex(Function(v) v.Key = "T01")   ' 体温 34～42
         frm.dgvIchiran.CurrentCell = frm.dgvIchiran.Rows(nRow).Cells(0)
+        ' 何も変えずに閉じる：破棄の確認を出さずに閉じる（開いたダイアログの題だけ）
+        Assert.Single(OpenDialog(Of DS9041)(frm.btnEdit, Sub(d) d.btnBack.PerformClick()))
 
         Dim lstTexts = OpenDialog(Of DS9041)(frm.btnEdit, Sub(d)
                                                               d.gccNumMaxVal.Value = 30D
