@@ -36,9 +36,11 @@ Public Class ClsGetMacAdress
             ' four are read.
             ipaddr = BitConverter.ToInt32(objDestIP.GetAddressBytes, 0)
             MacAddrLen = MyMacAddress.Length
-            ' The result code is not checked, so on failure the string is built from the
-            ' unfilled zero buffer.
-            SendARP(ipaddr, 0, MyMacAddress, MacAddrLen)
+            ' A nonzero result code means the lookup failed, and an empty string is returned,
+            ' as GetMyMacAddress does when no adapter is found.
+            If SendARP(ipaddr, 0, MyMacAddress, MacAddrLen) <> 0 Then
+                Return ""
+            End If
             ' This gives the same shape as BitConverter.ToString, so bytes 0, 26, 43 give
             ' "00-1A-2B".
             mac = String.Join("-", (From z As Byte In MyMacAddress Select Convert.ToString(z, 16).PadLeft(2, "0"c)).ToArray).ToUpper
