@@ -247,7 +247,7 @@ Partial Public Class DS1201
 
             ' The end date is the start plus the day count minus one. For example, seven days
             ' starting on a Monday end on the Sunday.
-            m_stuSyohosenInfData.SEdate = RemvdateStringSep(DateAdd(DateInterval.Day, CDbl(gccNumNissu.Text) - 1, dtmChk))
+            m_stuSyohosenInfData.SEdate = RemvdateStringSep(DateAdd(DateInterval.Day, CDbl(ConvStr(gccNumNissu.Text, "0")) - 1, dtmChk))
             m_stuSyohosenInfData.Nisuu = gccNumNissu.Text
 
             m_stuSyohosenInfData.SYEdate = LeftTrim(GdtSyohouYukoEd.Number, 8)
@@ -345,6 +345,8 @@ Partial Public Class DS1201
                     m_stuLstFukuyakuInfoData.Item(iNo) = stuFukuyakuSys
 
                 Else
+                    stuFukuyakuSys = New StuFukuyakuInfoData
+                    stuFukuyakuSys.No = Me.m_stuLstFukuyakuInfoData.Count + 1
                     stuFukuyakuSys.SistuCD = c_strKikanCode
                     stuFukuyakuSys.RiyouCD = m_strRiyousyaCD
                     stuFukuyakuSys.SyohouCD = m_strSyohoCD
