@@ -547,6 +547,9 @@ Public Class DS9011
                 arrImage = Convert.FromBase64String(Convert.ToBase64String(arrImage))
                 PctFace.Image = objImageConverter.ConvertFrom(arrImage)
                 PctFace.SizeMode = PictureBoxSizeMode.Zoom
+                objThumbnailImage.Dispose()
+                objSourceImage.Dispose()
+                objImage.Dispose()
 
             End If
 
