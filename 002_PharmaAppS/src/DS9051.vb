@@ -678,9 +678,10 @@ Public Class DS9051
     Private Sub btnSearchRiyo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchRiyo.Click
         Try
             If gccTbxSrcName.Text <> "" Then
-                ' Quotes are doubled for the filter expression, so "山" gives "Name Like '%山%' AND
-                ' Flg=False". Flg=False keeps linked users out of the search result.
-                m_bdsAllRiyousya.Filter = "Name Like '%" & gccTbxSrcName.Text.Replace("'", "''") & "%'" & " AND Flg=False"
+                ' Quotes are doubled and * % [ ] bracketed for the filter expression, so "山" gives
+                ' "Name Like '%山%' AND Flg=False". Flg=False keeps linked users out of the search
+                ' result.
+                m_bdsAllRiyousya.Filter = "Name Like '%" & EscapeLikeValue(gccTbxSrcName.Text).Replace("'", "''") & "%'" & " AND Flg=False"
             Else
                 m_bdsAllRiyousya.Filter = "Flg=False"
             End If

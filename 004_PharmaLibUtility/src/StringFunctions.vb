@@ -1,5 +1,5 @@
 ''' <summary>
-''' 文字列の切り出し関数
+''' 文字列関数
 ''' </summary>
 Public Module StringFunctions
 
@@ -17,6 +17,22 @@ Public Module StringFunctions
     ''' </summary>
     Public Function RightTrim(ByVal strValue As String, ByVal nLen As Integer) As String
         Return Microsoft.VisualBasic.Right(strValue, nLen)
+    End Function
+
+    ''' <summary>
+    ''' Like 式で特別な意味を持つ文字を [] で囲む
+    ''' </summary>
+    Public Function EscapeLikeValue(ByVal strValue As String) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In strValue
+            Select Case c
+                Case "*"c, "%"c, "["c, "]"c
+                    sb.Append("[").Append(c).Append("]")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
     End Function
 
 End Module

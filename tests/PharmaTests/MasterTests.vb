@@ -135,6 +135,7 @@ Public Class MasterTests
     <Fact>
     Public Sub FS9050_PharmacyFoundByPartOfName_LinksTwoResidents_IsListed()
         Dim frm = OpenFromMenu(Of FS9050)("関連薬局")
+        Dim nFoundByStar As Integer = -1
         OpenDialog(Of DS9051)(frm.btnNew, Sub(d)
                                               d.gccTbxSrcIryouKName.Focus()   ' 薬局名は LostFocus で検索条件になる
                                               d.gccTbxSrcIryouKName.Text = "ひかり"
@@ -148,11 +149,16 @@ Public Class MasterTests
                                                   CType(d.dgvAllRiyousya.Rows(i).DataBoundItem, DataRowView).Row("Checked") = True
                                               Next
                                               d.btnAddSel.PerformClick()
+                                              ' 名前に * を打って検索しても閉じず、当てはまる利用者なしになる
+                                              d.gccTbxSrcName.Text = "木*"
+                                              d.btnSearchRiyo.PerformClick()
+                                              nFoundByStar = d.dgvAllRiyousya.Rows.Count
                                               SaveAndWait(d)
                                           End Sub)
         Dim stuYakkyoku = Rows(Of StuYakkyokuInfData)(frm.dgvIchiran).Single(Function(y) y.IryouKNm.Contains("ひかり"))
         Dim lstLinked = ClsWebApiOfT(Of StuRiyousyaIchiranData).GetLstData(ClientModules.CreateApiUrl(
             "AC9050/GetYakkyokuRiyousyaIchiran?Tdate={0}&SCode={1}&ICode={2}", Date.Now.ToString("yyyyMMdd"), c_strKikanCode, stuYakkyoku.IryouKCD))
+        Assert.Equal(0, nFoundByStar)
         Assert.Equal(2, lstLinked.Count)
     End Sub
 
