@@ -261,13 +261,13 @@ Public Class ClsConvFukuCode
     End Function
 
     ''' <summary>
-    ''' Looks up m_strArrTonpukuSbt. Example: "5" gives 坐薬, and an unknown code gives "".
+    ''' Looks up m_strArrYakuType. Example: "5" gives ＪＡＮコード, and an unknown code gives "".
     ''' </summary>
     Public Shared Function ConvYakuTypeCodeToName(strCode As String) As String
         Dim strRetVal As String = ""
-        For nIdx As Byte = 0 To m_strArrTonpukuSbt.Length / 2 - 1
-            If m_strArrTonpukuSbt(nIdx, 0) = strCode Then
-                strRetVal += m_strArrTonpukuSbt(nIdx, 1)
+        For nIdx As Byte = 0 To m_strArrYakuType.Length / 2 - 1
+            If m_strArrYakuType(nIdx, 0) = strCode Then
+                strRetVal += m_strArrYakuType(nIdx, 1)
                 Return strRetVal
             End If
         Next

@@ -161,7 +161,7 @@ Public Class CodeAndComparerTests
         Assert.Equal("3", ClsConvFukuCode.ConvKengenNameToCode(ClsConvFukuCode.ConvKengenCodeToName("3")))
         Assert.Equal("頓服薬(内)", ClsConvFukuCode.ConvKusuriSbtCodeToName("52"))
         Assert.Equal("21", ClsConvFukuCode.ConvKusuriSbtNameToCode("外用薬"))
-        Assert.Equal("坐薬", ClsConvFukuCode.ConvYakuTypeCodeToName("5"))
+        Assert.Equal("ＪＡＮコード", ClsConvFukuCode.ConvYakuTypeCodeToName("5"))
         Assert.Equal("", ClsConvFukuCode.ConvYakuTypeCodeToName("7"))
     End Sub
 
