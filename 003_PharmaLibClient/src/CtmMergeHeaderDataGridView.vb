@@ -44,6 +44,11 @@ Public Class CtmMergeHeaderDataGridView
     ''' <remarks>本クラス外の変更反映時使用するDataGridViewオブジェクト用</remarks>
     Private Shared m_dgvSelf As CtmMergeHeaderDataGridView
 
+    ''' <summary>
+    ''' 生成済みGridビューの一覧
+    ''' </summary>
+    Private Shared m_dgvList As New List(Of CtmMergeHeaderDataGridView)
+
 
     Public Sub New()
         ' A single header row by default. The list is created here so painting and resizing never
@@ -54,6 +59,11 @@ Public Class CtmMergeHeaderDataGridView
         InitializeComponent()
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         m_dgvSelf = Me
+        m_dgvList.Add(Me)
+    End Sub
+
+    Private Sub Me_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        m_dgvList.Remove(Me)
     End Sub
 
     Private Sub Me_CellPainting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles Me.CellPainting
@@ -66,18 +76,19 @@ Public Class CtmMergeHeaderDataGridView
 
             '結合の設定対象セルか？
             Dim mergeHeadVets = MergeHeaders.Where(Function(item) e.ColumnIndex >= item.StartCol AndAlso e.ColumnIndex <= item.EndCol)
-            ' Each merge covering this column takes one header row. The column's own header text
-            ' fills the rows left below them, whatever RowIndex the merges carry.
-            Dim mergeHeadVetCount As Integer = mergeHeadVets.Count
             ' Setting Handled suppresses the default header painting for every column header, so
             ' the merged blocks and the remaining single-column area below them must all be drawn
             ' in this handler.
             e.Handled = True
             For Each mergeHeader In mergeHeadVets
-                ' A block is drawn only while painting its start column, at the full width of all
-                ' its columns. Other columns in the range skip drawing it but still lose its row
-                ' from their own area.
-                If mergeHeader.StartCol <> e.ColumnIndex Then
+                ' A block is drawn only while painting its first displayed column, at the visible
+                ' width of all its columns. Other columns in the range skip drawing it but still
+                ' lose its row from their own area.
+                Dim nFirstCol As Integer = mergeHeader.StartCol
+                Do While nFirstCol < e.ColumnIndex AndAlso Me.GetCellDisplayRectangle(nFirstCol, -1, True).Width = 0
+                    nFirstCol += 1
+                Loop
+                If nFirstCol <> e.ColumnIndex Then
                     Continue For
                 End If
                 rctMergCell = CalcMergeHeaderCellRect(mergeHeader)
@@ -93,8 +104,18 @@ Public Class CtmMergeHeaderDataGridView
             ' throws OverflowException. For example, a header 60 high with 3 rows gives rows of
             ' 20, and one covering merge leaves a 40-high area starting 20 below the top.
             Dim cellHiehgt As Integer = CInt(rctMergCell.Height / CDbl(HeaderRowCount))
-            Dim notMergeCellHeigut As Integer = (HeaderRowCount - mergeHeadVetCount) * cellHiehgt
-            Dim notMergeCellTop As Integer = rctMergCell.Top + cellHiehgt * mergeHeadVetCount
+            ' Each merge covering this column takes the header row given by its RowIndex. The
+            ' column's own header text fills the first run of rows left free by them.
+            Dim nFreeRow As Integer = 0
+            Do While nFreeRow < HeaderRowCount AndAlso mergeHeadVets.Any(Function(item) item.RowIndex = nFreeRow)
+                nFreeRow += 1
+            Loop
+            Dim nFreeRowEnd As Integer = nFreeRow
+            Do While nFreeRowEnd < HeaderRowCount AndAlso Not mergeHeadVets.Any(Function(item) item.RowIndex = nFreeRowEnd)
+                nFreeRowEnd += 1
+            Loop
+            Dim notMergeCellHeigut As Integer = (nFreeRowEnd - nFreeRow) * cellHiehgt
+            Dim notMergeCellTop As Integer = rctMergCell.Top + cellHiehgt * nFreeRow
 
             Dim rctNoMerg As New Rectangle(rctMergCell.Left, _
                                            notMergeCellTop, _
@@ -108,19 +129,21 @@ Public Class CtmMergeHeaderDataGridView
     End Sub
 
     Private Sub Me_ColumnWidthChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles Me.ColumnWidthChanged
-        If Me.Rows.Count <= 0 Then Exit Sub
+        If Me.ColumnCount <= 0 Then Exit Sub
 
-        Dim mergeHeadVet = MergeHeaders.FirstOrDefault(Function(item) e.Column.Index >= item.StartCol AndAlso _
-                                                                        e.Column.Index <= item.EndCol)
-        If mergeHeadVet Is Nothing Then
+        Dim mergeHeadVets = MergeHeaders.Where(Function(item) e.Column.Index >= item.StartCol AndAlso _
+                                                                e.Column.Index <= item.EndCol)
+        If Not mergeHeadVets.Any() Then
             Exit Sub
         End If
 
         ' The block's width depends on every column in it and is painted from its start column, so
-        ' all of its headers are invalidated, not just the resized one. Only the first block
-        ' covering the column is handled.
-        For index = mergeHeadVet.StartCol To mergeHeadVet.EndCol
-            Me.InvalidateCell(index, -1)
+        ' all of its headers are invalidated, not just the resized one. Every block covering the
+        ' column is handled.
+        For Each mergeHeadVet In mergeHeadVets
+            For index = mergeHeadVet.StartCol To mergeHeadVet.EndCol
+                Me.InvalidateCell(index, -1)
+            Next
         Next
 
     End Sub
@@ -129,7 +152,7 @@ Public Class CtmMergeHeaderDataGridView
     Private Sub Me_Scroll(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs) Handles Me.Scroll
         ' Only horizontal scrolling changes which part of each column is visible.
         If e.ScrollOrientation <> ScrollOrientation.HorizontalScroll Then Exit Sub
-        If Me.Rows.Count <= 0 Then Exit Sub
+        If Me.ColumnCount <= 0 Then Exit Sub
 
         'ヘッダ全体を再描画
         For nCnt As Integer = 0 To Me.ColumnCount - 1
@@ -174,6 +197,11 @@ Public Class CtmMergeHeaderDataGridView
         Next
 
         Dim rctOrg = Me.GetCellDisplayRectangle(objMergeHeader.StartCol, -1, True)
+        ' When the start column is out of view, the block starts at its first displayed column.
+        For nColIndex As Integer = objMergeHeader.StartCol + 1 To objMergeHeader.EndCol
+            If rctOrg.Width <> 0 Then Exit For
+            rctOrg = Me.GetCellDisplayRectangle(nColIndex, -1, True)
+        Next
         Dim nCellHeigut As Integer = CInt(rctOrg.Height / CDbl(HeaderRowCount))
 
         rctMerg.X = rctOrg.X
@@ -253,7 +281,7 @@ Public Class CtmMergeHeaderDataGridView
         '折り返し（""文字列が長いときに折り返して表示できるようにする）
         Select Case objCellStyle.WrapMode
             Case DataGridViewTriState.True
-                nFlg = nFlg Or TextFormatFlags.EndEllipsis
+                nFlg = nFlg Or TextFormatFlags.WordBreak Or TextFormatFlags.EndEllipsis
             Case DataGridViewTriState.NotSet
 
             Case DataGridViewTriState.False
@@ -262,8 +290,8 @@ Public Class CtmMergeHeaderDataGridView
 
         Dim rctFont As New Rectangle(rctCell.X + objCellStyle.Padding.Left, _
                                      rctCell.Y + objCellStyle.Padding.Top, _
-                                     rctCell.Width - objCellStyle.Padding.Right - 1, _
-                                     rctCell.Height - objCellStyle.Padding.Bottom - 1)
+                                     rctCell.Width - objCellStyle.Padding.Left - objCellStyle.Padding.Right - 1, _
+                                     rctCell.Height - objCellStyle.Padding.Top - objCellStyle.Padding.Bottom - 1)
 
         TextRenderer.DrawText(g, strText, objCellStyle.Font, rctFont, objCellStyle.ForeColor, nFlg)
     End Sub
@@ -377,12 +405,21 @@ Public Class CtmMergeHeaderDataGridView
         End Sub
 
         ''' <summary>
-        ''' Every property change repaints the grid held in the shared field, which is the most
-        ''' recently constructed grid rather than necessarily the item's owner.
+        ''' Every property change repaints each grid whose list holds the item, or else the most
+        ''' recently constructed grid.
         ''' </summary>
         Private Sub Me_MergeHeaderPropChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.MergeHeaderPropChanged
             '生成されたデザイナコードからInvalidateが発行されない件の不具合対応
-            m_dgvSelf.Invalidate()
+            Dim bOwnerFound As Boolean = False
+            For Each dgv In m_dgvList
+                If dgv.MergeHeaders IsNot Nothing AndAlso dgv.MergeHeaders.Contains(Me) Then
+                    dgv.Invalidate()
+                    bOwnerFound = True
+                End If
+            Next
+            If Not bOwnerFound Then
+                m_dgvSelf.Invalidate()
+            End If
         End Sub
 
     End Class
