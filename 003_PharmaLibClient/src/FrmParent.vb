@@ -225,6 +225,10 @@ Public Class FrmParent
     ''' すべてのフォームをクリアする
     ''' </summary>
     Public Sub Clear()
+        For Each frmElem As Form In m_stkFormStack.ToArray
+            frmElem.Close()
+            frmElem.Dispose()
+        Next
         m_stkFormStack.Clear()
         pnlFormContainer.Controls.Clear()
     End Sub
@@ -340,9 +344,10 @@ Public Class FrmParent
     Private Sub tsiMenuItemVersion_Click(sender As Object, e As EventArgs) Handles tsiMenuItemVersion.Click
 
         Try
-            Dim dlgVersion As New DlgVersion()
+            Using dlgVersion As New DlgVersion()
 
-            dlgVersion.ShowDialog(Me)
+                dlgVersion.ShowDialog(Me)
+            End Using
 
         Catch ex As Exception
             AddExceptionInfo(ex)
