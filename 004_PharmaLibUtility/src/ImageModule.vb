@@ -28,7 +28,9 @@ Public Module ImageModule
             ' The Decimal products are rounded to Integer, e.g. scale 0.5 turns 200x150 into
             ' 100x75.
             Dim objSize = New Size(Bmp.Width * nScale, Bmp.Height * nScale)
-            Bmp = ReCreateBmp(Bmp, objSize)
+            Dim bmpOrg As Bitmap = Bmp
+            Bmp = ReCreateBmp(bmpOrg, objSize)
+            bmpOrg.Dispose()
         End If
 
         Return Bmp
