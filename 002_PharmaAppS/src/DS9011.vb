@@ -794,9 +794,10 @@ Public Class DS9011
     Private Sub btnSearch_Click(sender As Object, e As EventArgs) Handles btnSearch.Click
         Try
             If gccTbxSrcIryouKName.Text <> "" Then
-                ' Single quotes are doubled so a name containing one keeps the filter expression
-                ' valid. The Flg condition stays so pharmacies already moved remain hidden.
-                m_bdsSUseYakkyoku.Filter = "Name Like " & "'%" & Replace(gccTbxSrcIryouKName.Text, "'", "''") & "%'" & " AND Flg=False"
+                ' Single quotes are doubled and * % [ ] bracketed so a name containing one keeps the
+                ' filter expression valid. The Flg condition stays so pharmacies already moved remain
+                ' hidden.
+                m_bdsSUseYakkyoku.Filter = "Name Like " & "'%" & Replace(EscapeLikeValue(gccTbxSrcIryouKName.Text), "'", "''") & "%'" & " AND Flg=False"
             Else
                 m_bdsSUseYakkyoku.Filter = "Flg=False"
             End If
