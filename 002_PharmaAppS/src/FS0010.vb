@@ -209,21 +209,21 @@ Public Class FS0010
     ''' <remarks></remarks>
     Private Sub ShowDlgConfig(sender As Object, e As EventArgs)
         'コンフィグダイアログの各項目に設定値を反映
-        Using dlgLoanDeviceStockKind As New DlgConfig
+        Using dlgConfig As New DlgConfig
             ' The dialog starts from the current setting, so cancelling leaves it unchanged.
-            dlgLoanDeviceStockKind.chkCsvExport_IncludeShisetsuCd.Checked = My.Settings.bCsvExport_IncludeShisetsuCd
+            dlgConfig.chkCsvExport_IncludeShisetsuCd.Checked = My.Settings.bCsvExport_IncludeShisetsuCd
 
             'コンフィグダイアログを表示
-            ClientDefines.c_frmParent.SetDialog(Me, dlgLoanDeviceStockKind)
+            ClientDefines.c_frmParent.SetDialog(Me, dlgConfig)
 
             'OKボタン以外の動作で閉じられた場合は何もしない
-            If dlgLoanDeviceStockKind.DialogResult <> System.Windows.Forms.DialogResult.OK Then
+            If dlgConfig.DialogResult <> System.Windows.Forms.DialogResult.OK Then
                 ' Only the OK result writes back. Any other way of closing keeps the old value.
                 Return
             End If
 
             'チェック状態を設定に保存
-            My.Settings.bCsvExport_IncludeShisetsuCd = dlgLoanDeviceStockKind.chkCsvExport_IncludeShisetsuCd.Checked
+            My.Settings.bCsvExport_IncludeShisetsuCd = dlgConfig.chkCsvExport_IncludeShisetsuCd.Checked
             Return
         End Using
 
