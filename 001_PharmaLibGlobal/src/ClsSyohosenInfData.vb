@@ -53,7 +53,7 @@ Public Class ClsSyohosenInfData
     <JsonProperty(PropertyName:="SYEdate")>
     Public Property strSYEdate() As String
 
-    ''' <summary>使用期間1のみの場合はフラグONにする　T-1408-4256</summary>
+    ''' <summary>使用期間1のみの場合はフラグONにする</summary>
     <JsonProperty(PropertyName:="TeikiyakuFlg")>
     Public Property bTeikiyakuFlg() As Boolean
 

@@ -950,10 +950,10 @@ Public Class DS9011
 
             'UI初期化
             If m_enmMode = EnmMode.Add Then
-                'STEP1 自動採番
+                '自動採番
                 tbxCode.Text = Await MakeNewRiyousyaCDAsync()
 
-                'STEP1 UI初期化
+                'UI初期化
                 SetLoadDataToControl("", gccTbxFamilyName, m_dctControl, EnmControlPropetyType.Value)
                 SetLoadDataToControl("", gccTbxFirstName, m_dctControl, EnmControlPropetyType.Value)
                 SetLoadDataToControl(Nothing, gccDteBirthDay, m_dctControl, EnmControlPropetyType.Value)
@@ -967,7 +967,7 @@ Public Class DS9011
 
             Else
                 tbxCode.Text = m_stuRiyousyaDaicho.RiyouCD
-                'STEP1 UI初期化
+                'UI初期化
                 SetLoadDataToControl(m_stuRiyousyaDaicho.RiyouMyj, gccTbxFamilyName, m_dctControl, EnmControlPropetyType.Value)
                 SetLoadDataToControl(m_stuRiyousyaDaicho.RiyouNme, gccTbxFirstName, m_dctControl, EnmControlPropetyType.Value)
                 ' The date is cleared first so an empty BirthDate leaves it blank.
