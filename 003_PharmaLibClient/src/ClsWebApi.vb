@@ -11,7 +11,7 @@ Public Class ClsWebApiOfT(Of T)
     'データをLIST(of T)として取得
     Public Shared Function GetLstData(ByVal strUrl As String) As List(Of T)
         Try
-            Dim strJson As String = "" 'サーバから受けたJasonそのまま
+            Dim strJson As String = "" 'サーバから受けたJSONそのまま
             Dim strStatus As String = ""
 
             Dim objGetByWebApi As New ClsGetByWebApi 'WEB APIにtoken読ませてDownLoadFile
@@ -19,7 +19,7 @@ Public Class ClsWebApiOfT(Of T)
             Dim tmp As String = ClientDefines.c_strApiBaseUrl
             tmp += "Token"
             Try
-                objGetByWebApi.GetDataFromWebAPI(strUrl, tmp, strJson, strStatus) 'サーバからstringとしてJasonを取得
+                objGetByWebApi.GetDataFromWebAPI(strUrl, tmp, strJson, strStatus) 'サーバからstringとしてJSONを取得
             Catch ex As Exception
                 Throw New Exception(String.Format(My.Resources.CM_X_Exception, "サーバーからデータ取得"), ex)
             End Try
@@ -80,7 +80,7 @@ Public Class ClsWebApi
             Dim tmp As String = ClientDefines.c_strApiBaseUrl
             tmp += "Token"
             Try
-                objGetByWebApi.GetDataFromWebAPI(strUrl, tmp, strJson, strStatus) 'サーバからstringとしてJasonを取得
+                objGetByWebApi.GetDataFromWebAPI(strUrl, tmp, strJson, strStatus) 'サーバからstringとしてJSONを取得
                 Return strJson
             Catch ex As Exception
                 ex.Data.Add("JSON", strJson)
