@@ -23,7 +23,7 @@ Public Module WebApiServerFunctions
                            ByVal vstrOutString As String)
 
         Dim strLogFilepath As String
-        Dim strDiriInfo As String
+        Dim strLogLine As String
         Dim strNowDay As String
         Dim sw As System.IO.StreamWriter
         strLogFilepath = cstrLogFilepath
@@ -31,7 +31,7 @@ Public Module WebApiServerFunctions
         ' Any failure is swallowed, so logging never throws to the caller.
         Try
             strLogFilepath = strLogFilepath.Replace("yyyyMMdd", strNowDay)
-            strDiriInfo = ""
+            strLogLine = ""
 
             ' Only entries whose level is at or above the configured level are written.
             If CLogOutputLevel <= strLogType Then
@@ -39,21 +39,21 @@ Public Module WebApiServerFunctions
                 ' page.
                 sw = New System.IO.StreamWriter(strLogFilepath, True, System.Text.Encoding.Default)
 
-                strDiriInfo = Format(Now, "yyyy/MM/dd HH:mm:ss") & vbTab
+                strLogLine = Format(Now, "yyyy/MM/dd HH:mm:ss") & vbTab
 
                 ' Levels outside 0 to 2 get no label text.
                 Select Case strLogType
                     Case LogLevel.Info
-                        strDiriInfo = strDiriInfo & "Info   :"
+                        strLogLine = strLogLine & "Info   :"
                     Case LogLevel.Warn
-                        strDiriInfo = strDiriInfo & "Warning:"
+                        strLogLine = strLogLine & "Warning:"
                     Case LogLevel.Err
-                        strDiriInfo = strDiriInfo & "Error  :"
+                        strLogLine = strLogLine & "Error  :"
                 End Select
 
-                strDiriInfo = strDiriInfo & "(" & ClassName & "." & FuncName & ")"
-                strDiriInfo = strDiriInfo & vstrOutString
-                sw.WriteLine(strDiriInfo)
+                strLogLine = strLogLine & "(" & ClassName & "." & FuncName & ")"
+                strLogLine = strLogLine & vstrOutString
+                sw.WriteLine(strLogLine)
                 sw.Close()
             End If
         Catch ex As Exception

@@ -537,12 +537,12 @@ Public Module ClientFunctions
     Public Sub ExecSelectQueryFromWebAPI(ByVal v_strAPIUri As String, ByVal v_strArrParams(,) As String, ByRef r_strGetdata As String, ByRef r_objJson As Object)
 
         Dim strErrInf As String = ""
-        Dim objTxt As ClsGetByWebApi
+        Dim objGetByWebApi As ClsGetByWebApi
         Dim strTokenUri As String = ""
         Dim strApiUri As String
 
-        objTxt = New ClsGetByWebApi
-        objTxt.SetauthInfo(c_strAccessID, c_strAccessPass)
+        objGetByWebApi = New ClsGetByWebApi
+        objGetByWebApi.SetauthInfo(c_strAccessID, c_strAccessPass)
 
         'トークン取得、データ取得処理を分ける
         strTokenUri = c_strApiBaseUrl
@@ -556,7 +556,7 @@ Public Module ClientFunctions
             strApiUri = Replace(strApiUri, v_strArrParams(nCnt, 0), v_strArrParams(nCnt, 1))
         Next
 
-        objTxt.GetDataFromWebAPI(strApiUri, strTokenUri, r_strGetdata, strErrInf)
+        objGetByWebApi.GetDataFromWebAPI(strApiUri, strTokenUri, r_strGetdata, strErrInf)
 
         ' r_strGetdata keeps the raw response text and r_objJson receives its parsed form.
         r_objJson = JsonConvert.DeserializeObject(r_strGetdata)

@@ -16,10 +16,10 @@ Public Class ClsWebApiOfT(Of T)
 
             Dim objGetByWebApi As New ClsGetByWebApi 'WEB APIにtoken読ませてDownLoadFile
             objGetByWebApi.SetauthInfo(ClientDefines.c_strAccessID, ClientDefines.c_strAccessPass)
-            Dim tmp As String = ClientDefines.c_strApiBaseUrl
-            tmp += "Token"
+            Dim strTokenUrl As String = ClientDefines.c_strApiBaseUrl
+            strTokenUrl += "Token"
             Try
-                objGetByWebApi.GetDataFromWebAPI(strUrl, tmp, strJson, strStatus) 'サーバからstringとしてJSONを取得
+                objGetByWebApi.GetDataFromWebAPI(strUrl, strTokenUrl, strJson, strStatus) 'サーバからstringとしてJSONを取得
             Catch ex As Exception
                 Throw New Exception(String.Format(My.Resources.CM_X_Exception, "サーバーからデータ取得"), ex)
             End Try
@@ -77,10 +77,10 @@ Public Class ClsWebApi
 
             Dim objGetByWebApi As New ClsGetByWebApi 'WEB APIにtoken読ませてDownLoadFile
             objGetByWebApi.SetauthInfo(ClientDefines.c_strAccessID, ClientDefines.c_strAccessPass)
-            Dim tmp As String = ClientDefines.c_strApiBaseUrl
-            tmp += "Token"
+            Dim strTokenUrl As String = ClientDefines.c_strApiBaseUrl
+            strTokenUrl += "Token"
             Try
-                objGetByWebApi.GetDataFromWebAPI(strUrl, tmp, strJson, strStatus) 'サーバからstringとしてJSONを取得
+                objGetByWebApi.GetDataFromWebAPI(strUrl, strTokenUrl, strJson, strStatus) 'サーバからstringとしてJSONを取得
                 Return strJson
             Catch ex As Exception
                 ex.Data.Add("JSON", strJson)
@@ -130,10 +130,10 @@ Public Class ClsWebApi
 
             Dim objPostByWebApi As New ClsPostByWebApi
             objPostByWebApi.SetauthInfo(ClientDefines.c_strAccessID, ClientDefines.c_strAccessPass)
-            Dim tmp As String = ClientDefines.c_strApiBaseUrl
-            tmp += "Token"
+            Dim strTokenUrl As String = ClientDefines.c_strApiBaseUrl
+            strTokenUrl += "Token"
             Try
-                objPostByWebApi.PostDataToWebAPI(strUrl, tmp, objArrPostData, strResponse, strStatus) 'サーバからstring 未使用
+                objPostByWebApi.PostDataToWebAPI(strUrl, strTokenUrl, objArrPostData, strResponse, strStatus) 'サーバからstring 未使用
             Catch ex As Exception
                 ex.Data.Add("URL", strUrl)
                 Throw New Exception(String.Format(My.Resources.CM_X_Exception, "サーバーへデータ送信"), ex)
@@ -152,10 +152,10 @@ Public Class ClsWebApi
 
         Dim objDeleteByWebApi As New ClsDeleteByWebAPI
         objDeleteByWebApi.SetauthInfo(ClientDefines.c_strAccessID, ClientDefines.c_strAccessPass)
-        Dim tmp As String = ClientDefines.c_strApiBaseUrl
-        tmp += "Token"
+        Dim strTokenUrl As String = ClientDefines.c_strApiBaseUrl
+        strTokenUrl += "Token"
         Try
-            objDeleteByWebApi.DeleteDataFromWebAPI(strUrl, tmp, strResponse, strStatus)
+            objDeleteByWebApi.DeleteDataFromWebAPI(strUrl, strTokenUrl, strResponse, strStatus)
         Catch ex As Exception
             ex.Data.Add("URL", strUrl)
             Throw New Exception(String.Format(My.Resources.CM_X_Exception, "サーバーへデータ削除の要求送信"), ex)

@@ -288,12 +288,12 @@ Public Class CtmMergeHeaderDataGridView
 
         End Select
 
-        Dim rctFont As New Rectangle(rctCell.X + objCellStyle.Padding.Left, _
+        Dim rctText As New Rectangle(rctCell.X + objCellStyle.Padding.Left, _
                                      rctCell.Y + objCellStyle.Padding.Top, _
                                      rctCell.Width - objCellStyle.Padding.Left - objCellStyle.Padding.Right - 1, _
                                      rctCell.Height - objCellStyle.Padding.Top - objCellStyle.Padding.Bottom - 1)
 
-        TextRenderer.DrawText(g, strText, objCellStyle.Font, rctFont, objCellStyle.ForeColor, nFlg)
+        TextRenderer.DrawText(g, strText, objCellStyle.Font, rctText, objCellStyle.ForeColor, nFlg)
     End Sub
 
     ''' <summary>
@@ -440,18 +440,18 @@ Public Class CtmMergeHeaderDataGridView
             If destinationType Is GetType(System.ComponentModel.Design.Serialization.InstanceDescriptor) AndAlso _
                 value IsNot Nothing AndAlso _
                 TypeOf value Is ClsMergeHeader Then
-                Dim ctlParsent = DirectCast(value, ClsMergeHeader)
+                Dim objMergeHeader = DirectCast(value, ClsMergeHeader)
 
                 ' The type array and argument order must match the five-parameter constructor
                 ' exactly. If they don't, GetConstructor returns Nothing and the item cannot be
                 ' written as code.
                 Return New ComponentModel.Design.Serialization.InstanceDescriptor( _
-                    ctlParsent.GetType.GetConstructor(New Type() {GetType(Integer), _
+                    objMergeHeader.GetType.GetConstructor(New Type() {GetType(Integer), _
                                                                   GetType(Integer), _
                                                                   GetType(Integer), _
                                                                   GetType(String), _
                                                                   GetType(DataGridViewCellStyle)}), _
-                    New Object() {ctlParsent.RowIndex, ctlParsent.StartCol, ctlParsent.EndCol, ctlParsent.Text, ctlParsent.CellStyle})
+                    New Object() {objMergeHeader.RowIndex, objMergeHeader.StartCol, objMergeHeader.EndCol, objMergeHeader.Text, objMergeHeader.CellStyle})
             End If
             Return MyBase.ConvertTo(context, culture, value, destinationType)
         End Function
@@ -480,16 +480,16 @@ Public Class CtmMergeHeaderDataGridView
 
             ' Any item type other than ClsMergeHeader yields Nothing.
             If itemType.Name = GetType(ClsMergeHeader).Name Then
-                Dim ctr = New ClsMergeHeader
+                Dim objMergeHeader = New ClsMergeHeader
                 ' A clone keeps each new item's style separate from the grid's default header
                 ' style.
-                ctr.CellStyle = m_dgvSelf.ColumnHeadersDefaultCellStyle.Clone()
+                objMergeHeader.CellStyle = m_dgvSelf.ColumnHeadersDefaultCellStyle.Clone()
                 ' A new item spans columns 0 to 1 on the top row until edited.
-                ctr.StartCol = 0
-                ctr.EndCol = 1
-                ctr.RowIndex = 0
-                ctr.Text = "NewText"
-                obj = ctr
+                objMergeHeader.StartCol = 0
+                objMergeHeader.EndCol = 1
+                objMergeHeader.RowIndex = 0
+                objMergeHeader.Text = "NewText"
+                obj = objMergeHeader
             End If
             Return obj
         End Function

@@ -160,8 +160,8 @@ Public Class FrmParent
                 targetForm.Dispose()
             End While
 
-            Dim topViewController As Form = m_stkFormStack.Peek
-            topViewController.Visible = True
+            Dim frmTop As Form = m_stkFormStack.Peek
+            frmTop.Visible = True
         End If
 
     End Sub
@@ -177,8 +177,8 @@ Public Class FrmParent
             pnlFormContainer.Controls.Remove(targetForm)
             targetForm.Close()
             targetForm.Dispose()
-            Dim topViewController As Form = m_stkFormStack.Peek
-            topViewController.Visible = True
+            Dim frmTop As Form = m_stkFormStack.Peek
+            frmTop.Visible = True
         End If
     End Sub
 
@@ -214,8 +214,8 @@ Public Class FrmParent
                 ' If the target was the bottom form, the stack is now empty and there is nothing
                 ' to show.
                 If m_stkFormStack.Count > 0 Then
-                    Dim topViewController As Form = m_stkFormStack.Peek
-                    topViewController.Visible = True
+                    Dim frmTop As Form = m_stkFormStack.Peek
+                    frmTop.Visible = True
                 End If
             End If
         End If
