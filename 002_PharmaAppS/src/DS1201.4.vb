@@ -121,7 +121,7 @@ Partial Public Class DS1201
             End If
 
             '処方元医療機関コード取得
-            strGetApiUrl = CreateApiUrl(cGetWebAPIAdd5, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD)
+            strGetApiUrl = CreateApiUrl(m_strCstApiUrlGetIryoukikan, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD)
             m_stuLsIryoukikanInfData = ClsWebApiOfT(Of StuIryoukikanInfData).GetLstData(strGetApiUrl)
 
             ' Runs after m_strSyohoCD has its default.
@@ -524,11 +524,11 @@ Partial Public Class DS1201
     End Function
 
     Private Sub DeleteSelRec()
-        Dim strGetApiUrl As String
+        Dim strDeleteApiUrl As String
         ' Deletes the sheet keyed by m_strSyohoCD, so it must hold the selected sheet's code
         ' before the call.
-        strGetApiUrl = CreateApiUrl(m_strCstApiUrlDeleteTrans, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD, m_strSyohoCD)
-        ClsWebApi.DeleteData(strGetApiUrl)
+        strDeleteApiUrl = CreateApiUrl(m_strCstApiUrlDeleteTrans, m_strTaisyoDate, c_strKikanCode, m_strRiyousyaCD, m_strSyohoCD)
+        ClsWebApi.DeleteData(strDeleteApiUrl)
 
     End Sub
 
@@ -586,7 +586,7 @@ Partial Public Class DS1201
             GdtTaisyoDate.Value = ConvdateStringToDate(m_strTaisyoDate)
 
             '処方箋データの読込みとDgvへの表示
-            LoadAndDispDgvAsync()
+            LoadAndDispDgv()
 
             '該当行の選択とスクロール
             SelectDatagridViewRow()

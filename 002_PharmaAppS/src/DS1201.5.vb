@@ -20,7 +20,7 @@ Partial Public Class DS1201
 
 #Region "カスタムメソッド"
     ''' <summary>処方箋データを読込み、一覧と選択中の処方箋を表示する</summary>
-    Private Sub LoadAndDispDgvAsync()
+    Private Sub LoadAndDispDgv()
         LoadIchiranRecAfterMakeDataTable()
         MakeComboboxData()
         MakeIchiranDataFromDataTable(False)
@@ -39,7 +39,7 @@ Partial Public Class DS1201
     Private Sub ReloadSyohoList()
         m_bSyokika = True
         Try
-            LoadAndDispDgvAsync()
+            LoadAndDispDgv()
         Finally
             m_bSyokika = False
         End Try

@@ -99,7 +99,7 @@ Partial Public Class DS1201
     Private Const m_strCstApiUrlGetSyohosen As String = "AC1000/GetSyohosenInfo?Tdate={0}&SCode={1}&RCode={2}&bSyousai=true" '処方箋一覧情報取得（詳細含む）
     Private Const m_strCstApiUrlGetFukuyaku As String = "AC1000/GetFukuyakuInfo?Tdate={0}&SCode={1}&RCode={2}&ShCode={3}" '処方該当メイン情報を読込み後、服薬情報のみ取得する場合用
     Private Const m_strCstApiUrlGetSyohoCodeMax As String = "AC1000/GetSyohouCodeMaxNo?Tdate={0}&SCode={1}&RCode={2}" '処方箋コード、枝番MAX取得
-    Private Const cGetWebAPIAdd5 As String = "AC1000/GetSyohoIryoukikanIchiranInfData?Tdate={0}&SCode={1}&RCode={2}" '医療機関マスター取得
+    Private Const m_strCstApiUrlGetIryoukikan As String = "AC1000/GetSyohoIryoukikanIchiranInfData?Tdate={0}&SCode={1}&RCode={2}" '医療機関マスター取得
     ''' <summary>
     ''' bNewMode is part of the constant text, so every call through this URL sends True; it has no
     ''' placeholders and nothing is substituted.

@@ -136,10 +136,9 @@ Public Class DS9011
     Private Sub GetKanrenYakkyoku()
         'Get data from api
         Dim strGetDate As String = Date.Now.ToString("yyyyMMdd")
-        Dim strArea As String = c_strKikanCode
         Dim strUrl As String = CreateApiUrl(m_strCstApiUrlGetYakkyokuInf,
                                         {strGetDate,
-                                         strArea})
+                                         c_strKikanCode})
         'Add url parameters, and read from web api
         Dim clsListYakkyokuInfData As List(Of StuYakkyokuInfData) = ClsWebApiOfT(Of StuYakkyokuInfData).GetLstData(strUrl)
         ' When the call returns Nothing, the previous list is kept.
@@ -227,10 +226,9 @@ Public Class DS9011
     Private Sub GetSyohoYakkyoku()
         'Get data from api
         Dim strGetDate As String = Date.Now.ToString("yyyyMMdd")
-        Dim strArea As String = c_strKikanCode
         Dim strUrl As String = CreateApiUrl(m_strCstApiUrlGetSyohoYakkyokuInf,
                                               {strGetDate,
-                                         strArea, tbxCode.Text})
+                                         c_strKikanCode, tbxCode.Text})
 
         'Add url parameters, and read from web api
         Dim clsSyohoYakkukuData As List(Of StuYakkyokuInfData) = ClsWebApiOfT(Of StuYakkyokuInfData).GetLstData(strUrl)
@@ -853,23 +851,23 @@ Public Class DS9011
     ''' </summary>
     Private Async Function MakeNewRiyousyaCDAsync() As Task(Of String)
         Try
-            Dim strSubCode As String
+            Dim strJson As String
 
             ShowLoading(Me)
-            strSubCode = ""
+            strJson = ""
             Dim strUrl As String
 
             Await Task.Run(Sub()
                                Dim strGetDate As String = Date.Now.ToString("yyyyMMdd")
                                strUrl = CreateApiUrl(m_strCstApiUrlGetRiyousyaMaxCD,
                                                     {strGetDate, c_strKikanCode})
-                               strSubCode = GetStrData(strUrl)
+                               strJson = GetStrData(strUrl)
                            End Sub)
 
             HideLoading(Me)
 
             Dim objDt As PharmaAppS.DSetCommon.GetvaluesDataDataTable = New PharmaAppS.DSetCommon.GetvaluesDataDataTable()
-            If SetDatatableDataCommon.SetValuesDt(objDt, strSubCode) = False Then
+            If SetDatatableDataCommon.SetValuesDt(objDt, strJson) = False Then
                 Return ""
             End If
 

@@ -364,7 +364,7 @@ Public Class DS9051
 	''' <param name="sender"></param>
 	''' <param name="e"></param>
 	''' <remarks></remarks>
-	Private Sub DS9041_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
+	Private Sub DS9051_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Shown
 
 	End Sub
 	''' <summary>
@@ -627,7 +627,7 @@ Public Class DS9051
 	''' <remarks></remarks>
 	Private Async Function LoadAndDispAsync() As Task
 		Try
-			Dim m_strNowApiUrl As String
+			Dim strUrl As String
 			ShowLoading(Me)
 			Await Task.Run(
 			Sub()
@@ -638,9 +638,9 @@ Public Class DS9051
 				' SelectionChangeCommitted and LostFocus instead of reading the controls. Clicking
 				' the search button moves focus away, so the typed name is captured before this
 				' runs. Before any prefecture is chosen, m_strSelTodofukenCD is Nothing.
-				m_strNowApiUrl = CreateApiUrl(m_strCstApiUrlGetSelYakkyokuInf, strTdate, c_strKikanCode, m_strSelTodofukenCD, m_strYakName)
+				strUrl = CreateApiUrl(m_strCstApiUrlGetSelYakkyokuInf, strTdate, c_strKikanCode, m_strSelTodofukenCD, m_strYakName)
 
-				Dim stuLstYakkyokuInf As List(Of StuYakkyokuInfData) = ClsWebApiOfT(Of StuYakkyokuInfData).GetLstData(m_strNowApiUrl)
+				Dim stuLstYakkyokuInf As List(Of StuYakkyokuInfData) = ClsWebApiOfT(Of StuYakkyokuInfData).GetLstData(strUrl)
 				' If the API returns Nothing, the previous search result stays in the list.
 				If stuLstYakkyokuInf IsNot Nothing Then
 					m_stuLstStuYakkyokuInf = New SortableBindingList(Of StuYakkyokuInfData)(stuLstYakkyokuInf)

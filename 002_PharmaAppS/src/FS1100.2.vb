@@ -60,7 +60,7 @@ Partial Public Class FS1100
     ''' データの表示部分の初期化
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub LoadAndInitAsync()
+    Private Sub LoadAndInit()
 
         Try
 

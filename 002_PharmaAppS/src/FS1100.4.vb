@@ -54,7 +54,7 @@ Partial Public Class FS1100
         Try
             uscDateChanger1.CurrentDate = Date.Today
 
-            LoadAndInitAsync()
+            LoadAndInit()
 
             LoadIchiranFromWebApi()
             MakeAndDispNowPage()

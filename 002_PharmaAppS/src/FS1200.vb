@@ -117,7 +117,7 @@ Partial Public Class FS1200
 
     ''' <summary>全てのコントロールにDataTable内のデータを反映</summary>
     Private Sub SetDataTableToControlsAll()
-        Dim strShohoData As String = ""
+        Dim strMemo As String = ""
         ' 処方箋情報
         SetDataTableToSyohoInfContol()
         ' 連絡事項情報
@@ -126,9 +126,9 @@ Partial Public Class FS1200
         If m_stuLstComment.Count > 0 Then
             ' Only the first comment is shown; with no comments the empty string is passed so the
             ' memo is blanked rather than left with old text.
-            strShohoData = ConvertStr(m_stuLstComment(0).Comment)
+            strMemo = ConvertStr(m_stuLstComment(0).Comment)
         End If
-        SetLoadDataToControl(strShohoData, tbxMemo, m_dctControl)
+        SetLoadDataToControl(strMemo, tbxMemo, m_dctControl)
 
 
     End Sub

@@ -12,18 +12,18 @@ Partial Public Class FS1400
     Private Sub UpdateFilterYakujoNumberCollabo()
         ' Start from period-filtered rows so that values outside the chosen period are never
         ' offered.
-        Dim seqUpdateOk = GetPeriodFilteredDataForCollabo()
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameS_Collabo, _
+        Dim seqFiltered = GetPeriodFilteredDataForCollabo()
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameS_Collabo, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameS = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakkyokuNameCollabo, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakkyokuNameCollabo, _
                                                 Function(stu, strComboItemKey) stu.YakkyokuName = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameY_Collabo, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameY_Collabo, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameY = strComboItemKey)
 
         ' Key and text are both SyohouCD, the same field the other methods compare with the chosen
         ' item key. Picking a code here therefore matches rows when those lists are rebuilt.
         BindCmbWithCurrentItemKeep(Me.cmbFilterYakujoNumberCollabo, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.SyohouCD, stu.SyohouCD))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.SyohouCD, stu.SyohouCD))
     End Sub
 
     ''' <summary>
@@ -31,18 +31,18 @@ Partial Public Class FS1400
     ''' never by itself.
     ''' </summary>
     Private Sub UpdateFilterLastUpdateOPNameS_Collabo()
-        Dim seqUpdateOk = GetPeriodFilteredDataForCollabo()
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakujoNumberCollabo, _
+        Dim seqFiltered = GetPeriodFilteredDataForCollabo()
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakujoNumberCollabo, _
                                                 Function(stu, strComboItemKey) stu.SyohouCD = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakkyokuNameCollabo, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakkyokuNameCollabo, _
                                                 Function(stu, strComboItemKey) stu.YakkyokuName = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameY_Collabo, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameY_Collabo, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameY = strComboItemKey)
 
         ' Keying by LastUpdateOPNameS keeps this combo's item key in step with the comparisons
         ' made in the sibling methods.
         BindCmbWithCurrentItemKeep(Me.cmbFilterLastUpdateOPNameS_Collabo, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameS, stu.LastUpdateOPNameS))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameS, stu.LastUpdateOPNameS))
     End Sub
 
     ''' <summary>
@@ -50,32 +50,32 @@ Partial Public Class FS1400
     ''' its own combo.
     ''' </summary>
     Private Sub UpdateFilterYakkyokuNameCollabo()
-        Dim seqUpdateOk = GetPeriodFilteredDataForCollabo()
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakujoNumberCollabo, _
+        Dim seqFiltered = GetPeriodFilteredDataForCollabo()
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakujoNumberCollabo, _
                                                 Function(stu, strComboItemKey) stu.SyohouCD = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameS_Collabo, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameS_Collabo, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameS = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameY_Collabo, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameY_Collabo, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameY = strComboItemKey)
 
         BindCmbWithCurrentItemKeep(Me.cmbFilterYakkyokuNameCollabo, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.YakkyokuName, stu.YakkyokuName))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.YakkyokuName, stu.YakkyokuName))
     End Sub
 
     ''' <summary>
     ''' Same pattern for LastUpdateOPNameY, filtered by the three other collaboration combos.
     ''' </summary>
     Private Sub UpdateFilterLastUpdateOPNameY_Collabo()
-        Dim seqUpdateOk = GetPeriodFilteredDataForCollabo()
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakujoNumberCollabo, _
+        Dim seqFiltered = GetPeriodFilteredDataForCollabo()
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakujoNumberCollabo, _
                                                 Function(stu, strComboItemKey) stu.SyohouCD = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameS_Collabo, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameS_Collabo, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameS = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakkyokuNameCollabo, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakkyokuNameCollabo, _
                                                 Function(stu, strComboItemKey) stu.YakkyokuName = strComboItemKey)
 
         BindCmbWithCurrentItemKeep(Me.cmbFilterLastUpdateOPNameY_Collabo, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameY, stu.LastUpdateOPNameY))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameY, stu.LastUpdateOPNameY))
     End Sub
 
     ''' <summary>
@@ -84,16 +84,16 @@ Partial Public Class FS1400
     ''' by the other list's selection.
     ''' </summary>
     Private Sub UpdateFilterYakujoNumberTokki()
-        Dim seqUpdateOk = GetPeriodFilteredDataForTokki()
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameS_Tokki, _
+        Dim seqFiltered = GetPeriodFilteredDataForTokki()
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameS_Tokki, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameS = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakkyokuNameTokki, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakkyokuNameTokki, _
                                                 Function(stu, strComboItemKey) stu.YakkyokuName = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameY_Tokki, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameY_Tokki, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameY = strComboItemKey)
 
         BindCmbWithCurrentItemKeep(Me.cmbFilterYakujoNumberTokki, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.SyohouCD, stu.SyohouCD))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.SyohouCD, stu.SyohouCD))
     End Sub
 
     ''' <summary>
@@ -101,16 +101,16 @@ Partial Public Class FS1400
     ''' agreement combos only.
     ''' </summary>
     Private Sub UpdateFilterLastUpdateOPNameS_Tokki()
-        Dim seqUpdateOk = GetPeriodFilteredDataForTokki()
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakujoNumberTokki, _
+        Dim seqFiltered = GetPeriodFilteredDataForTokki()
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakujoNumberTokki, _
                                                 Function(stu, strComboItemKey) stu.SyohouCD = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakkyokuNameTokki, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakkyokuNameTokki, _
                                                 Function(stu, strComboItemKey) stu.YakkyokuName = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameY_Tokki, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameY_Tokki, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameY = strComboItemKey)
 
         BindCmbWithCurrentItemKeep(Me.cmbFilterLastUpdateOPNameS_Tokki, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameS, stu.LastUpdateOPNameS))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameS, stu.LastUpdateOPNameS))
     End Sub
 
     ''' <summary>
@@ -118,16 +118,16 @@ Partial Public Class FS1400
     ''' reason as above.
     ''' </summary>
     Private Sub UpdateFilterYakkyokuNameTokki()
-        Dim seqUpdateOk = GetPeriodFilteredDataForTokki()
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakujoNumberTokki, _
+        Dim seqFiltered = GetPeriodFilteredDataForTokki()
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakujoNumberTokki, _
                                                 Function(stu, strComboItemKey) stu.SyohouCD = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameS_Tokki, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameS_Tokki, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameS = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameY_Tokki, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameY_Tokki, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameY = strComboItemKey)
 
         BindCmbWithCurrentItemKeep(Me.cmbFilterYakkyokuNameTokki, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.YakkyokuName, stu.YakkyokuName))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.YakkyokuName, stu.YakkyokuName))
     End Sub
 
     ''' <summary>
@@ -135,16 +135,16 @@ Partial Public Class FS1400
     ''' agreement combos only.
     ''' </summary>
     Private Sub UpdateFilterLastUpdateOPNameY_Tokki()
-        Dim seqUpdateOk = GetPeriodFilteredDataForTokki()
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakujoNumberTokki, _
+        Dim seqFiltered = GetPeriodFilteredDataForTokki()
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakujoNumberTokki, _
                                                 Function(stu, strComboItemKey) stu.SyohouCD = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterLastUpdateOPNameS_Tokki, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterLastUpdateOPNameS_Tokki, _
                                                 Function(stu, strComboItemKey) stu.LastUpdateOPNameS = strComboItemKey)
-        seqUpdateOk = FilterByComboBox(seqUpdateOk, Me.cmbFilterYakkyokuNameTokki, _
+        seqFiltered = FilterByComboBox(seqFiltered, Me.cmbFilterYakkyokuNameTokki, _
                                                 Function(stu, strComboItemKey) stu.YakkyokuName = strComboItemKey)
 
         BindCmbWithCurrentItemKeep(Me.cmbFilterLastUpdateOPNameY_Tokki, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameY, stu.LastUpdateOPNameY))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPNameY, stu.LastUpdateOPNameY))
     End Sub
 
     ''' <summary>
@@ -152,9 +152,9 @@ Partial Public Class FS1400
     ''' period-filtered rows are used as they are.
     ''' </summary>
     Private Sub UpdateFilterLastUpdateOPNameS_Contact()
-        Dim seqUpdateOk = GetPeriodFilteredDataForContact()
+        Dim seqFiltered = GetPeriodFilteredDataForContact()
 
         BindCmbWithCurrentItemKeep(Me.cmbFilterLastUpdateOPNameS_Contact, m_dicFilterHeadItems, _
-                                    seqUpdateOk, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPName, stu.LastUpdateOPName))
+                                    seqFiltered, Function(stu) New KeyValuePair(Of String, String)(stu.LastUpdateOPName, stu.LastUpdateOPName))
     End Sub
 End Class
