@@ -25,7 +25,6 @@ Public Class ClsGetMacAdress
         Dim MyMacAddress(5) As Byte
         Dim ipaddr As Int32
         Dim MacAddrLen As Int32
-        Dim mac As String
 
         ' ARP cannot resolve loopback, so any address starting with 127 returns the local
         ' adapter instead.
@@ -43,8 +42,7 @@ Public Class ClsGetMacAdress
             End If
             ' This gives the same shape as BitConverter.ToString, so bytes 0, 26, 43 give
             ' "00-1A-2B".
-            mac = String.Join("-", (From z As Byte In MyMacAddress Select Convert.ToString(z, 16).PadLeft(2, "0"c)).ToArray).ToUpper
-            Return mac
+            Return String.Join("-", (From z As Byte In MyMacAddress Select Convert.ToString(z, 16).PadLeft(2, "0"c)).ToArray).ToUpper
         End If
     End Function
     Private Function GetMyMacAddress() As String
@@ -57,7 +55,6 @@ Public Class ClsGetMacAdress
                 oNetInf.NetworkInterfaceType = NetworkInterfaceType.Loopback Then
                 Continue For
             End If
-            Dim strName As String = oNetInf.Name
             Dim strPhysAddress As String = BitConverter.ToString(oPhysicalAddress.GetAddressBytes)
             ' The first adapter that is up wins, and the result is an empty string if none is
             ' up.

@@ -264,11 +264,9 @@ Public Class ClsConvFukuCode
     ''' Looks up m_strArrYakuType. Example: "5" gives ＪＡＮコード, and an unknown code gives "".
     ''' </summary>
     Public Shared Function ConvYakuTypeCodeToName(strCode As String) As String
-        Dim strRetVal As String = ""
         For nIdx As Byte = 0 To m_strArrYakuType.Length / 2 - 1
             If m_strArrYakuType(nIdx, 0) = strCode Then
-                strRetVal += m_strArrYakuType(nIdx, 1)
-                Return strRetVal
+                Return m_strArrYakuType(nIdx, 1)
             End If
         Next
         Return ""

@@ -42,8 +42,7 @@ Public Class ClsIchiranManager
     ''' </summary>
     Public Function AddGcLabel(strBaseName As String, nCol As Integer, nRow As Integer, Optional enmAlignType As EnmAlignType = EnmAlignType.CenterMiddle, Optional strText As String = "", Optional dFontSize As Single = m_dCstLblFontSize) As Buttons.GcLabel
         Dim objLabel As Buttons.GcLabel
-        Dim strName As String = strBaseName
-        objLabel = MakeGcLabel(strName, enmAlignType, strText, dFontSize)
+        objLabel = MakeGcLabel(strBaseName, enmAlignType, strText, dFontSize)
         AddControl(objLabel, nCol, nRow)
         Return objLabel
     End Function
@@ -90,8 +89,7 @@ Public Class ClsIchiranManager
 
     Public Function AddGcButton(strBaseName As String, nCol As Integer, nRow As Integer, Optional strText As String = "") As Buttons.GcButton
         Dim objBtn As Buttons.GcButton
-        Dim strName As String = strBaseName
-        objBtn = MakeGcButton(strName, strText)
+        objBtn = MakeGcButton(strBaseName, strText)
         AddControl(objBtn, nCol, nRow)
         Return objBtn
     End Function

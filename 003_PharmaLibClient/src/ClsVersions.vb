@@ -54,8 +54,7 @@ Public Class ClsVersions
     Public ReadOnly Property VersionPharmaWebApi As String
         Get
             Try
-                Dim strVer As String = LoadAndInitWebApiVer()
-                Return strVer
+                Return LoadAndInitWebApiVer()
             Catch ex As Exception
                 Return "-"
             End Try
@@ -102,8 +101,7 @@ Public Class ClsVersions
     ''' <remarks></remarks>
     Private Function LoadAndInitWebApiVer() As String
         Dim strUrl As String = CreateApiUrl(m_strCstApiUrlGetApiVer)
-        Dim strVer As String = Replace(ClsWebApi.GetStrData(strUrl), """", "")
-        Return strVer
+        Return Replace(ClsWebApi.GetStrData(strUrl), """", "")
     End Function
 
 

@@ -103,7 +103,7 @@ Public Class CtmMergeHeaderDataGridView
             ' HeaderRowCount must be at least 1. With 0 the division gives infinity and CInt
             ' throws OverflowException. For example, a header 60 high with 3 rows gives rows of
             ' 20, and one covering merge leaves a 40-high area starting 20 below the top.
-            Dim cellHiehgt As Integer = CInt(rctMergCell.Height / CDbl(HeaderRowCount))
+            Dim cellHiehgt As Integer = CInt(rctMergCell.Height / HeaderRowCount)
             ' Each merge covering this column takes the header row given by its RowIndex. The
             ' column's own header text fills the first run of rows left free by them.
             Dim nFreeRow As Integer = 0
@@ -202,7 +202,7 @@ Public Class CtmMergeHeaderDataGridView
             If rctOrg.Width <> 0 Then Exit For
             rctOrg = Me.GetCellDisplayRectangle(nColIndex, -1, True)
         Next
-        Dim nCellHeigut As Integer = CInt(rctOrg.Height / CDbl(HeaderRowCount))
+        Dim nCellHeigut As Integer = CInt(rctOrg.Height / HeaderRowCount)
 
         rctMerg.X = rctOrg.X
         ' Moves the block down by whole rows. For example, rows of 20 and RowIndex 1 put the block
@@ -242,7 +242,7 @@ Public Class CtmMergeHeaderDataGridView
         g.FillRectangle(New SolidBrush(objCellStyle.BackColor), rctCell)
 
         g.DrawRectangle( _
-            New Pen(Me.GridColor, CSng(nDividerWidth)), _
+            New Pen(Me.GridColor, nDividerWidth), _
             rectBorder)
 
         'セル内に表示する文字列を描画する

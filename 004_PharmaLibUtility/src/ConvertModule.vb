@@ -102,8 +102,7 @@ Public Module ConvertModule
 
         '和暦文字列の作成
         Try
-            Dim strJapDate As String = dteDate.ToString("ggyy年MM月dd日", cultureJP)
-            Return strJapDate
+            Return dteDate.ToString("ggyy年MM月dd日", cultureJP)
         Catch ex As Exception
             ' Dates outside the Japanese calendar's range throw while formatting and are returned
             ' as an empty string.
@@ -140,7 +139,7 @@ Public Module ConvertModule
         strBase = System.Text.RegularExpressions.Regex.Replace(strBase, "#$", "0")
 
         '小数点が必要な場合は末尾0詰めで小数点以下を追加する
-        If nSyosuPos > 0 Then strBase = strBase & "." & New String(Convert.ToChar("0"), nSyosuPos)
+        If nSyosuPos > 0 Then strBase = strBase & "." & New String("0"c, nSyosuPos)
         Return strBase
 
     End Function
@@ -149,11 +148,9 @@ Public Module ConvertModule
     ''' Base64から画像を生成する
     ''' </summary>
     Public Function GetImageFromBase64(strBase64 As String) As Image
-        Dim base64 As String = strBase64
-        Dim binary As Byte() = Convert.FromBase64String(base64)
+        Dim binary As Byte() = Convert.FromBase64String(strBase64)
         Dim ic = New System.Drawing.ImageConverter()
-        Dim img As Image = CType(ic.ConvertFrom(binary), Image)
-        Return img
+        Return CType(ic.ConvertFrom(binary), Image)
     End Function
 
 End Module
