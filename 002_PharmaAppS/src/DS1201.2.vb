@@ -97,12 +97,8 @@ Partial Public Class DS1201
         ''一覧用コントロール群にデータテーブルのデータを設定
         SetIchiranControlDataFromDataTable(0)
 
-        Dim enState As EnmState
-
-        enState = GetDefaultState()
-
         ' The state is worked out only after the list and selection have been set.
-        ChangeControlPropFromState(enState)
+        ChangeControlPropFromState(GetDefaultState())
 
     End Sub
 

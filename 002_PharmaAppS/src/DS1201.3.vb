@@ -215,7 +215,6 @@ Partial Public Class DS1201
         ' medication arrays that CommitByWebApi posts.
         Dim dataKey As String = ""
 
-        Dim dctLotData As New Dictionary(Of String, Dictionary(Of String, Single))
 
         ReDim m_clsArrSyohoInf(0)
 
@@ -331,7 +330,7 @@ Partial Public Class DS1201
 
                     ' If the amount differs, the record is rewritten and flagged 5. An unchanged
                     ' amount is flagged 1. New records below get 3.
-                    If (fukuQuery.ElementAtOrDefault(0).Josu) <> CSng(dicPreDatKeyValue(skey)) Then
+                    If (fukuQuery.ElementAtOrDefault(0).Josu) <> dicPreDatKeyValue(skey) Then
                         ' sikiCD is the dose time's 1-based position in dicPreDatKeyValue's order.
                         stuFukuyakuSys.sikiCD = nKey + 1
                         stuFukuyakuSys.Kbn = "1"

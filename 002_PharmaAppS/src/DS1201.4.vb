@@ -177,9 +177,9 @@ Partial Public Class DS1201
         stuTempSyohosenInfData.SyohouCD = m_strSyohoCD
         stuTempSyohosenInfData.SistuCD = c_strKikanCode
         stuTempSyohosenInfData.RiyouCD = m_strRiyousyaCD
-        stuTempSyohosenInfData.SyohouDate = LeftTrim(CType(Me.GdtSyohouHakko, GcDateTime).Number, 8)
-        stuTempSyohosenInfData.SHdate = LeftTrim(CType(Me.GdtSyohouHakko, GcDateTime).Number, 8)
-        stuTempSyohosenInfData.SSdate = LeftTrim(CType(Me.GdtFukuSt, GcDateTime).Number, 8)
+        stuTempSyohosenInfData.SyohouDate = LeftTrim(Me.GdtSyohouHakko.Number, 8)
+        stuTempSyohosenInfData.SHdate = LeftTrim(Me.GdtSyohouHakko.Number, 8)
+        stuTempSyohosenInfData.SSdate = LeftTrim(Me.GdtFukuSt.Number, 8)
 
         '終了日は 開始日 + 処方期間 - 1
         Dim dtm As DateTime = ConvdateStringToDate(stuTempSyohosenInfData.SHdate)
@@ -187,16 +187,16 @@ Partial Public Class DS1201
         ' SHdate.
         stuTempSyohosenInfData.SEdate = RemvdateStringSep(DateAdd(DateInterval.Day, CType(gccNumNissu.Text, Double) - 1, dtm))
 
-        stuTempSyohosenInfData.SYEdate = LeftTrim(CType(Me.GdtSyohouYukoEd, GcDateTime).Number, 8)
+        stuTempSyohosenInfData.SYEdate = LeftTrim(Me.GdtSyohouYukoEd.Number, 8)
         stuTempSyohosenInfData.Nisuu = gccNumNissu.Text
-        stuTempSyohosenInfData.FukuHindo = CType(1, String)
+        stuTempSyohosenInfData.FukuHindo = "1"
         stuTempSyohosenInfData.TeikiyakuFlg = True
         m_stuLstSyohosenInfData.Add(stuTempSyohosenInfData)
 
         Dim drwSyohouSen As DSetIchiran.FS0210_SRow = m_dtbDispSyohou.Rows.Add
         ' The row is already added, so No equals its 1-based position.
         drwSyohouSen.No = CType(m_dtbDispSyohou.Rows.Count, String)
-        drwSyohouSen.処方日 = CType(Me.GdtSyohouHakko, GcDateTime).Text
+        drwSyohouSen.処方日 = Me.GdtSyohouHakko.Text
         drwSyohouSen.処方コード = m_strSyohoCD
         '有効終了日は処方日と同じ
         GdtSyohouYukoEd.Value = GdtSyohou.Value
@@ -341,14 +341,12 @@ Partial Public Class DS1201
     ''' <param name="nNaxValue">最大値</param>
     Private Sub SetCtrlValidate(ByRef r_ccNumVal As GcNumber, Optional nNinValue As Integer = 1, Optional nNaxValue As Integer = 99)
         Dim strFormat As String
-        Dim ccNumVal2 As GcNumber
         ' The format is always sized for 99, while the accepted range comes from nNinValue and
         ' nNaxValue; the defaults give 1 to 99.
         strFormat = GetMaxNumStrFormat(99, 0)
-        ccNumVal2 = r_ccNumVal
-        ccNumVal2.Fields.SetFields(strFormat & ",,,-,")
+        r_ccNumVal.Fields.SetFields(strFormat & ",,,-,")
 
-        SetNumberValidateValAndInvalidMsg(gccNumValidator, ccNumVal2, nNinValue, nNaxValue)
+        SetNumberValidateValAndInvalidMsg(gccNumValidator, r_ccNumVal, nNinValue, nNaxValue)
 
     End Sub
 
@@ -559,9 +557,7 @@ Partial Public Class DS1201
     End Sub
 
     Private Sub SetYukoEndDate()
-        Dim lngTemp As Long
-        lngTemp = CType(Me.GdtFukuEd, GcDateTime).Number
-        CType(Me.GdtSyohouYukoEd, GcDateTime).Number = lngTemp
+        Me.GdtSyohouYukoEd.Number = Me.GdtFukuEd.Number
     End Sub
 #End Region
 

@@ -542,7 +542,6 @@ Public Class DS9011
                                                 Function() False, IntPtr.Zero)
                 objThumbnailImage.Save(objMemoryStream, System.Drawing.Imaging.ImageFormat.Jpeg)
                 arrImage = ConvStreamToBytes(objMemoryStream)
-                arrImage = Convert.FromBase64String(Convert.ToBase64String(arrImage))
                 PctFace.Image = objImageConverter.ConvertFrom(arrImage)
                 PctFace.SizeMode = PictureBoxSizeMode.Zoom
                 objThumbnailImage.Dispose()

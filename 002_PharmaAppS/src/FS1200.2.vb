@@ -465,7 +465,6 @@ Partial Public Class FS1200
     ''' <remarks></remarks>
     Private Sub cbxSyohosenNo_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSyohosenNo.SelectionChangeCommitted
         Try
-            Dim w_datCalTmp As Date = gccCalendar.FocusDate
 
             '処方選択変更時の操作
             '変更検出処理、キャンセルの場合、元に戻して処理中断
@@ -511,9 +510,9 @@ Partial Public Class FS1200
                 gccTblSyohosenInfo.Visible = False
             End If
 
-            UpdateLblWordCnt(CType(tbxRenrakuJikoStoY, Control), gccLblRenrakuJikoStoY_Cnt)
-            UpdateLblWordCnt(CType(tbxRenrakuJikoYtoS, Control), gccLblRenrakuJikoYtoS_Cnt)
-            UpdateLblWordCnt(CType(tbxRenrakuJiko, Control), gccLblRenrakuJikoCnt)
+            UpdateLblWordCnt(tbxRenrakuJikoStoY, gccLblRenrakuJikoStoY_Cnt)
+            UpdateLblWordCnt(tbxRenrakuJikoYtoS, gccLblRenrakuJikoYtoS_Cnt)
+            UpdateLblWordCnt(tbxRenrakuJiko, gccLblRenrakuJikoCnt)
             ' This is updated last, so it changes only after the switch has gone through.
             m_strShohoCD = ConvStr(cmbSyohosenNo.SelectedValue, "")
 
@@ -598,7 +597,7 @@ Partial Public Class FS1200
     ''' <remarks></remarks>
     Private Sub tbxRenrakuJikoStoY_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbxRenrakuJikoStoY.TextChanged
         Try
-            UpdateLblWordCnt(CType(tbxRenrakuJikoStoY, Control), gccLblRenrakuJikoStoY_Cnt)
+            UpdateLblWordCnt(tbxRenrakuJikoStoY, gccLblRenrakuJikoStoY_Cnt)
             '例外処理
         Catch ex As Exception
             AddExceptionInfo(ex)
@@ -619,7 +618,7 @@ Partial Public Class FS1200
     ''' <remarks></remarks>
     Private Sub tbxRenrakuJikoYtoS_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbxRenrakuJikoYtoS.TextChanged
         Try
-            UpdateLblWordCnt(CType(tbxRenrakuJikoYtoS, Control), gccLblRenrakuJikoYtoS_Cnt)
+            UpdateLblWordCnt(tbxRenrakuJikoYtoS, gccLblRenrakuJikoYtoS_Cnt)
             '例外処理
         Catch ex As Exception
             AddExceptionInfo(ex)
@@ -639,7 +638,7 @@ Partial Public Class FS1200
     ''' <remarks></remarks>
     Private Sub tbxRenrakuJiko_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbxRenrakuJiko.TextChanged
         Try
-            UpdateLblWordCnt(CType(tbxRenrakuJiko, Control), gccLblRenrakuJikoCnt)
+            UpdateLblWordCnt(tbxRenrakuJiko, gccLblRenrakuJikoCnt)
             '例外処理
         Catch ex As Exception
             AddExceptionInfo(ex)
@@ -665,7 +664,7 @@ Partial Public Class FS1200
     ''' <remarks></remarks>
     Private Sub tbxMemo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbxMemo.TextChanged
         Try
-            UpdateLblWordCnt(CType(tbxMemo, Control), gccLblMemoCnt)
+            UpdateLblWordCnt(tbxMemo, gccLblMemoCnt)
             '例外処理
         Catch ex As Exception
             AddExceptionInfo(ex)

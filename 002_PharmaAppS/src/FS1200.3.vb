@@ -152,10 +152,10 @@ Partial Public Class FS1200
             SetDayChangerFromCal()
             DisableInputCtrlAndContact()
 
-            UpdateLblWordCnt(CType(tbxRenrakuJikoStoY, Control), gccLblRenrakuJikoStoY_Cnt)
-            UpdateLblWordCnt(CType(tbxRenrakuJikoYtoS, Control), gccLblRenrakuJikoYtoS_Cnt)
-            UpdateLblWordCnt(CType(tbxRenrakuJiko, Control), gccLblRenrakuJikoCnt)
-            UpdateLblWordCnt(CType(tbxMemo, Control), gccLblMemoCnt)
+            UpdateLblWordCnt(tbxRenrakuJikoStoY, gccLblRenrakuJikoStoY_Cnt)
+            UpdateLblWordCnt(tbxRenrakuJikoYtoS, gccLblRenrakuJikoYtoS_Cnt)
+            UpdateLblWordCnt(tbxRenrakuJiko, gccLblRenrakuJikoCnt)
+            UpdateLblWordCnt(tbxMemo, gccLblMemoCnt)
             m_strShohoCD = ConvStr(cmbSyohosenNo.SelectedValue, "")
         Finally
             m_bIsSyokika = False
