@@ -160,7 +160,7 @@ Partial Public Class FS1200
         Dim w_int3 As Integer = 0
         For Each w_row1 In m_dtbTT_服薬時点１情報OfMonth
             If w_row1.年月日 = m_strTaisyoDate _
-                And w_row1.処方コード <> "99999999999" Then
+                And w_row1.処方コード <> m_strCstSyohoCDAll Then
                 ReDim Preserve m_clsArrFukuInf(w_int3)
                 m_clsArrFukuInf(w_int3) = New ClsInFukuyakuInfoData
                 m_clsArrFukuInf(w_int3).iSecNo = w_int3 + 1

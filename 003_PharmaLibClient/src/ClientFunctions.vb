@@ -96,7 +96,7 @@ Public Module ClientFunctions
 
                     CType(r_objControl, System.Windows.Forms.ComboBox).SelectedValue = CType(objSetValue, String)
 
-                ElseIf nOptPram = EnmControlPropetyType.CheckState Then
+                ElseIf nOptPram = EnmControlPropetyType.Index Then
 
                     CType(r_objControl, System.Windows.Forms.ComboBox).SelectedIndex = CType(objSetValue, Integer)
                 Else
@@ -248,7 +248,7 @@ Public Module ClientFunctions
                                         Return True
                                     End If
 
-                                ElseIf strSplt(1) = 2 Then
+                                ElseIf strSplt(1) = EnmControlPropetyType.Text Then
                                     If ConvStr(CType(objControleles(0), System.Windows.Forms.ComboBox).Text, "") <> ConvStr(strSplt(0), "") Then
                                         Return True
                                     End If
