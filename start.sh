@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Starts the web API stand-in on 127.0.0.1:18080 in the background, then the program (002_PharmaAppS).
+# Starts the web API stand-in on 127.0.0.1:18080 in the background, then the program (PharmaAppS).
 # The stand-in is stopped when the program exits. Builds nothing: run `dotnet build Pharma.sln` first.
 set -u
 cd "$(dirname "$0")"
@@ -8,4 +8,4 @@ srv=$!
 trap 'kill "$srv" 2>/dev/null; wait "$srv" 2>/dev/null' EXIT
 # wait until the stand-in accepts connections
 for i in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/18080) 2>/dev/null && break; sleep 0.1; done
-MONO_IOMAP=all mono 002_PharmaAppS/src/bin/Debug/net48/PharmaAppS.exe "$@"
+MONO_IOMAP=all mono PharmaAppS/src/bin/Debug/net48/PharmaAppS.exe "$@"

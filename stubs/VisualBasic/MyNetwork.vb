@@ -1,4 +1,4 @@
-' Replaces My.Computer.Network.DownloadFile (the 8-argument overload) for 003_PharmaLibClient: under Mono its progress window (showUI True, Microsoft.VisualBasic.Devices.MyProgressDialog) throws, so ClsUpdater and ClsSetting could not download.
+' Replaces My.Computer.Network.DownloadFile (the 8-argument overload) for PharmaLibClient: under Mono its progress window (showUI True, Microsoft.VisualBasic.Devices.MyProgressDialog) throws, so ClsUpdater and ClsSetting could not download.
 Imports System.IO
 Imports System.Net
 Imports System.Threading
