@@ -34,11 +34,11 @@ Partial Public Class FS1400
     Private components As System.ComponentModel.IContainer
 
 #Region "定数定義"
-    ''' <summary>API URL：月次処方箋情報取得</summary>
+    ''' <summary>API URL：月次施設内連絡事項取得</summary>
     Private Const m_strCstApiUrlGetMonthlyFukuyakuContact As String = "AC1000/GetMonthlyFukuyakuContact?Tdate={0}&SCode={1}&RCode={2}"
-    ''' <summary>API URL：月次処方箋情報取得</summary>
+    ''' <summary>API URL：月次(施設⇔薬局)連絡事項取得</summary>
     Private Const m_strCstApiUrlGetMonthlyFukuyakuCollaboContact As String = "AC1000/GetMonthlyFukuyakuCollaboContact?Tdate={0}&SCode={1}&RCode={2}"
-    ''' <summary>API URL：月次処方箋情報取得</summary>
+    ''' <summary>API URL：月次薬情特記事項取得</summary>
     Private Const m_strCstApiUrlGetMonthlyYakujoTokki As String = "AC1000/GetMonthlyYakujoTokki?Tdate={0}&SCode={1}&RCode={2}"
     ''' <summary>未設定時のフィルタ項目</summary>
     Private Const m_strCstFilterUnset As String = "指定なし"
