@@ -84,11 +84,7 @@ Public Class CtmMergeHeaderDataGridView
                 ' A block is drawn only while painting its first displayed column, at the visible
                 ' width of all its columns. Other columns in the range skip drawing it but still
                 ' lose its row from their own area.
-                Dim nFirstCol As Integer = mergeHeader.StartCol
-                Do While nFirstCol < e.ColumnIndex AndAlso Me.GetCellDisplayRectangle(nFirstCol, -1, True).Width = 0
-                    nFirstCol += 1
-                Loop
-                If nFirstCol <> e.ColumnIndex Then
+                If GetFirstDisplayedCol(mergeHeader) <> e.ColumnIndex Then
                     Continue For
                 End If
                 rctMergCell = CalcMergeHeaderCellRect(mergeHeader)
@@ -196,12 +192,8 @@ Public Class CtmMergeHeaderDataGridView
             nMergeCellWidth += rctWk.Width
         Next
 
-        Dim rctOrg = Me.GetCellDisplayRectangle(objMergeHeader.StartCol, -1, True)
         ' When the start column is out of view, the block starts at its first displayed column.
-        For nColIndex As Integer = objMergeHeader.StartCol + 1 To objMergeHeader.EndCol
-            If rctOrg.Width <> 0 Then Exit For
-            rctOrg = Me.GetCellDisplayRectangle(nColIndex, -1, True)
-        Next
+        Dim rctOrg = Me.GetCellDisplayRectangle(GetFirstDisplayedCol(objMergeHeader), -1, True)
         Dim nCellHeigut As Integer = CInt(rctOrg.Height / HeaderRowCount)
 
         rctMerg.X = rctOrg.X
@@ -212,6 +204,16 @@ Public Class CtmMergeHeaderDataGridView
         rctMerg.Width = nMergeCellWidth
         Return rctMerg
 
+    End Function
+
+    ''' <summary>
+    ''' 結合範囲で最初に表示されている列（どれも表示されていなければ先頭列）
+    ''' </summary>
+    Private Function GetFirstDisplayedCol(ByVal objMergeHeader As ClsMergeHeader) As Integer
+        For nColIndex As Integer = objMergeHeader.StartCol To objMergeHeader.EndCol
+            If Me.GetCellDisplayRectangle(nColIndex, -1, True).Width <> 0 Then Return nColIndex
+        Next
+        Return objMergeHeader.StartCol
     End Function
 
     ''' <summary>
